@@ -1,10 +1,10 @@
-Imports ISH
-Imports ISH.ISH2DEngine
-Imports ISH.PlugInLib
-Imports ISH.ISHCollections
-Imports ISH.DatenEinheiten
+Imports TORTERIO
+Imports TORTERIO.TORTERIO2DEngine
+Imports TORTERIO.PlugInLib
+Imports TORTERIO.TORTERIOCollections
+Imports TORTERIO.DatenEinheiten
 Imports System.threading
-Imports ISH.XMLStructure
+Imports TORTERIO.XMLStructure
 ''' <summary>
 ''' The view is built in the PlugInManager setter, not in InitializePlugIn.
 ''' </summary>
@@ -21,11 +21,11 @@ Public Class LiegLoader
     ''' instance.
     ''' </summary>
     Public Shared m_Kunde As String = ""
-    Public Property PlugInManager() As ISH.PlugInLib.PlugInManager Implements ISH.PlugInLib.IPlugIn.PlugInManager
+    Public Property PlugInManager() As TORTERIO.PlugInLib.PlugInManager Implements TORTERIO.PlugInLib.IPlugIn.PlugInManager
         Get
             Return m_liegUebersicht.Pluginmanager
         End Get
-        Set(value As ISH.PlugInLib.PlugInManager)
+        Set(value As TORTERIO.PlugInLib.PlugInManager)
             ' Every set builds a fresh view for the customer. Any name other than these three
             ' gets the generic ucLiegUebersicht, so spelling must match the setting.
             If m_Kunde = "SelviVo" Then
@@ -48,10 +48,10 @@ Public Class LiegLoader
         ' value. The value "LROOE" matches no branch there and selects the generic view.
         m_Kunde = PropertyService.Get(Of String)("RKVView.Costumer", "LROOE")
     End Sub
-    Public Sub CollectedDataChanged(ByVal sender As Object) Implements ISH.PlugInLib.IPlugIn.CollectedDataChanged
+    Public Sub CollectedDataChanged(ByVal sender As Object) Implements TORTERIO.PlugInLib.IPlugIn.CollectedDataChanged
 
     End Sub
-    Public Property ContainerForm() As System.Windows.Forms.Form Implements ISH.PlugInLib.IPlugIn.ContainerForm
+    Public Property ContainerForm() As System.Windows.Forms.Form Implements TORTERIO.PlugInLib.IPlugIn.ContainerForm
 
         Get
 
@@ -60,7 +60,7 @@ Public Class LiegLoader
 
         End Set
     End Property
-    Public Property ContainerFormMenu() As System.Windows.Forms.MenuStrip Implements ISH.PlugInLib.IPlugIn.ContainerFormMenu
+    Public Property ContainerFormMenu() As System.Windows.Forms.MenuStrip Implements TORTERIO.PlugInLib.IPlugIn.ContainerFormMenu
 
 
         Get
@@ -70,7 +70,7 @@ Public Class LiegLoader
 
         End Set
     End Property
-    Public Property DockingForm() As WeifenLuo.WinFormsUI.Docking.IDockContent Implements ISH.PlugInLib.IPlugIn.DockingForm
+    Public Property DockingForm() As WeifenLuo.WinFormsUI.Docking.IDockContent Implements TORTERIO.PlugInLib.IPlugIn.DockingForm
 
         Get
 
@@ -79,41 +79,41 @@ Public Class LiegLoader
 
         End Set
     End Property
-    Public Sub GraphDocChanged(ByVal GraphDoc As ISH.ISH2DEngine.ISHDocuments.ISHGDocument) Implements ISH.PlugInLib.IPlugIn.GraphDocChanged
+    Public Sub GraphDocChanged(ByVal GraphDoc As TORTERIO.TORTERIO2DEngine.TORTERIODocuments.TORTERIOGDocument) Implements TORTERIO.PlugInLib.IPlugIn.GraphDocChanged
 
     End Sub
-    Public Sub InitializeContainerForm() Implements ISH.PlugInLib.IPlugIn.InitializeContainerForm
+    Public Sub InitializeContainerForm() Implements TORTERIO.PlugInLib.IPlugIn.InitializeContainerForm
 
     End Sub
-    Public Function InitializePlugIn(ByVal GraphDoc As ISH.ISH2DEngine.ISHDocuments.ISHGDocument, ByVal CurrXMLDoc As ISH.XMLStructure.XMLDocument.XMLDoc) As Boolean Implements ISH.PlugInLib.IPlugIn.InitializePlugIn
+    Public Function InitializePlugIn(ByVal GraphDoc As TORTERIO.TORTERIO2DEngine.TORTERIODocuments.TORTERIOGDocument, ByVal CurrXMLDoc As TORTERIO.XMLStructure.XMLDocument.XMLDoc) As Boolean Implements TORTERIO.PlugInLib.IPlugIn.InitializePlugIn
 
     End Function
-    Public Event PlugInClosed As ISH.PlugInLib.PlugInClosedHandler Implements ISH.PlugInLib.IPlugIn.PlugInClosed
-    Public Event PlugInError As ISH.PlugInLib.PlugInErrorHandler Implements ISH.PlugInLib.IPlugIn.PlugInError
-    Public Sub PublishInformation(ByVal Receiver As String, ByVal Sender As String, ByVal Key As String, ByVal Data As Object) Implements ISH.PlugInLib.IPlugIn.PublishInformation
+    Public Event PlugInClosed As TORTERIO.PlugInLib.PlugInClosedHandler Implements TORTERIO.PlugInLib.IPlugIn.PlugInClosed
+    Public Event PlugInError As TORTERIO.PlugInLib.PlugInErrorHandler Implements TORTERIO.PlugInLib.IPlugIn.PlugInError
+    Public Sub PublishInformation(ByVal Receiver As String, ByVal Sender As String, ByVal Key As String, ByVal Data As Object) Implements TORTERIO.PlugInLib.IPlugIn.PublishInformation
 
     End Sub
-    Public Function QueryInformation(ByVal Key As String, ByVal Queried As String, ByVal sender As String) As Object Implements ISH.PlugInLib.IPlugIn.QueryInformation
+    Public Function QueryInformation(ByVal Key As String, ByVal Queried As String, ByVal sender As String) As Object Implements TORTERIO.PlugInLib.IPlugIn.QueryInformation
 
     End Function
-    Public Sub SelectedGraphElementsChanged(ByVal Elements As ISH.ISHCollections.ISHHashArrayList) Implements ISH.PlugInLib.IPlugIn.SelectedGraphElementsChanged
+    Public Sub SelectedGraphElementsChanged(ByVal Elements As TORTERIO.TORTERIOCollections.TORTERIOHashArrayList) Implements TORTERIO.PlugInLib.IPlugIn.SelectedGraphElementsChanged
 
     End Sub
     ''' <summary>
     ''' Always returns True without touching the view.
     ''' </summary>
-    Public Function ShutDownPlugIn() As Boolean Implements ISH.PlugInLib.IPlugIn.ShutDownPlugIn
+    Public Function ShutDownPlugIn() As Boolean Implements TORTERIO.PlugInLib.IPlugIn.ShutDownPlugIn
 
         Return True
 
     End Function
-    Public Sub UpgradeElementProperties(ByVal BaseElement As ISH.ISH2DEngine.ISHGraphObjects.ISHGBase, ByVal Values As ISH.XMLStructure.ISHTypeDescriptor) Implements ISH.PlugInLib.IPlugIn.UpgradeElementProperties
+    Public Sub UpgradeElementProperties(ByVal BaseElement As TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects.TORTERIOGBase, ByVal Values As TORTERIO.XMLStructure.TORTERIOTypeDescriptor) Implements TORTERIO.PlugInLib.IPlugIn.UpgradeElementProperties
 
     End Sub
-    Public Sub UpgradeTypeDescriptorBeforSelect(ByVal SelectedObject As ISH.XMLStructure.ISHTypeDescriptor) Implements ISH.PlugInLib.IPlugIn.UpgradeTypeDescriptorBeforSelect
+    Public Sub UpgradeTypeDescriptorBeforSelect(ByVal SelectedObject As TORTERIO.XMLStructure.TORTERIOTypeDescriptor) Implements TORTERIO.PlugInLib.IPlugIn.UpgradeTypeDescriptorBeforSelect
 
     End Sub
-    Public Sub XMLDocChanged(ByVal CurrXMLDoc As ISH.XMLStructure.XMLDocument.XMLDoc) Implements ISH.PlugInLib.IPlugIn.XMLDocChanged
+    Public Sub XMLDocChanged(ByVal CurrXMLDoc As TORTERIO.XMLStructure.XMLDocument.XMLDoc) Implements TORTERIO.PlugInLib.IPlugIn.XMLDocChanged
 
     End Sub
 End Class

@@ -4,7 +4,7 @@
 Public Class ucMFlaechen2
     Implements IAsyncUsercontrol
     Dim m_liegID As String
-    Dim m_pluginmanager As ISH.PlugInLib.PlugInManager
+    Dim m_pluginmanager As TORTERIO.PlugInLib.PlugInManager
     Dim tUCLoad As New cDatenLoad
     Public Sub New()
 
@@ -33,7 +33,7 @@ Public Class ucMFlaechen2
         TextboxenLeerSetzen()
     End Sub
 
-    Public Sub LoadDataAsync(ds As ISH.XMLStructure.ISHDataSource, liegid As String, pluginmanager As ISH.PlugInLib.PlugInManager) Implements IAsyncUsercontrol.LoadDataAsync
+    Public Sub LoadDataAsync(ds As TORTERIO.XMLStructure.TORTERIODataSource, liegid As String, pluginmanager As TORTERIO.PlugInLib.PlugInManager) Implements IAsyncUsercontrol.LoadDataAsync
         m_liegID = liegid
 
         tUCLoad.LoadDatenBrandschutzplan(ds, liegid, pluginmanager)

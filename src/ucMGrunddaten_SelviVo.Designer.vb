@@ -48,7 +48,7 @@ Partial Class ucMGrunddaten_SelviVo
         Me.Label10 = New System.Windows.Forms.Label()
         Me.tbBezirk = New System.Windows.Forms.TextBox()
         Me.Label9 = New System.Windows.Forms.Label()
-        Me.lvObjekt = New ISH.ISH_ListView()
+        Me.lvObjekt = New TORTERIO.TORTERIO_ListView()
         Me.colBez = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.colAdr = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.colJahr = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -188,7 +188,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbWirtschaftskoerper.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbWirtschaftskoerper.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbWirtschaftskoerper.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbWirtschaftskoerper.Location = New System.Drawing.Point(126, 3)
         Me.tbWirtschaftskoerper.Name = "tbWirtschaftskoerper"
         Me.tbWirtschaftskoerper.ReadOnly = True
@@ -199,7 +199,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbAnschrift.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbAnschrift.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbAnschrift.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbAnschrift.Location = New System.Drawing.Point(126, 28)
         Me.tbAnschrift.Name = "tbAnschrift"
         Me.tbAnschrift.ReadOnly = True
@@ -210,7 +210,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbObjekttyp.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbObjekttyp.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbObjekttyp.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbObjekttyp.Location = New System.Drawing.Point(126, 53)
         Me.tbObjekttyp.Name = "tbObjekttyp"
         Me.tbObjekttyp.ReadOnly = True
@@ -221,7 +221,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbEigentumsverhaeltnis.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbEigentumsverhaeltnis.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbEigentumsverhaeltnis.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbEigentumsverhaeltnis.Location = New System.Drawing.Point(126, 78)
         Me.tbEigentumsverhaeltnis.Name = "tbEigentumsverhaeltnis"
         Me.tbEigentumsverhaeltnis.ReadOnly = True
@@ -243,7 +243,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbLiegID.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbLiegID.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbLiegID.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbLiegID.Location = New System.Drawing.Point(126, 103)
         Me.tbLiegID.Name = "tbLiegID"
         Me.tbLiegID.ReadOnly = True
@@ -265,7 +265,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbBelastung.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbBelastung.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbBelastung.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbBelastung.Location = New System.Drawing.Point(126, 128)
         Me.tbBelastung.Name = "tbBelastung"
         Me.tbBelastung.ReadOnly = True
@@ -276,7 +276,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbGRSTFlaeche.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbGRSTFlaeche.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbGRSTFlaeche.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbGRSTFlaeche.Location = New System.Drawing.Point(525, 128)
         Me.tbGRSTFlaeche.Name = "tbGRSTFlaeche"
         Me.tbGRSTFlaeche.ReadOnly = True
@@ -287,7 +287,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbGRSTNR.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbGRSTNR.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbGRSTNR.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbGRSTNR.Location = New System.Drawing.Point(525, 103)
         Me.tbGRSTNR.Name = "tbGRSTNR"
         Me.tbGRSTNR.ReadOnly = True
@@ -298,7 +298,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbEZ.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbEZ.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbEZ.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbEZ.Location = New System.Drawing.Point(525, 78)
         Me.tbEZ.Name = "tbEZ"
         Me.tbEZ.ReadOnly = True
@@ -349,7 +349,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbKGName.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbKGName.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbKGName.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbKGName.Location = New System.Drawing.Point(525, 28)
         Me.tbKGName.Name = "tbKGName"
         Me.tbKGName.ReadOnly = True
@@ -370,7 +370,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbkgnr.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbkgnr.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbkgnr.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbkgnr.Location = New System.Drawing.Point(525, 53)
         Me.tbkgnr.Name = "tbkgnr"
         Me.tbkgnr.ReadOnly = True
@@ -391,7 +391,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbBezirk.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbBezirk.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbBezirk.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbBezirk.Location = New System.Drawing.Point(525, 3)
         Me.tbBezirk.Name = "tbBezirk"
         Me.tbBezirk.ReadOnly = True
@@ -520,7 +520,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbLiegWidmung.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbLiegWidmung.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbLiegWidmung.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbLiegWidmung.Location = New System.Drawing.Point(126, 153)
         Me.tbLiegWidmung.Name = "tbLiegWidmung"
         Me.tbLiegWidmung.ReadOnly = True
@@ -542,7 +542,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbNebenadresse.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbNebenadresse.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbNebenadresse.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbNebenadresse.Location = New System.Drawing.Point(126, 178)
         Me.tbNebenadresse.Name = "tbNebenadresse"
         Me.tbNebenadresse.ReadOnly = True
@@ -563,7 +563,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbGFZBestand.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbGFZBestand.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbGFZBestand.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbGFZBestand.Location = New System.Drawing.Point(525, 153)
         Me.tbGFZBestand.Name = "tbGFZBestand"
         Me.tbGFZBestand.ReadOnly = True
@@ -584,7 +584,7 @@ Partial Class ucMGrunddaten_SelviVo
         '
         Me.tbLGVST.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tbLGVST.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbLGVST.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.tbLGVST.Location = New System.Drawing.Point(525, 178)
         Me.tbLGVST.Name = "tbLGVST"
         Me.tbLGVST.ReadOnly = True

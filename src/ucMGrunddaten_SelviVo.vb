@@ -1,11 +1,11 @@
 Imports System.Data.SqlClient
-Imports ISH.PlugInLib
-Imports ISH.XMLStructure
+Imports TORTERIO.PlugInLib
+Imports TORTERIO.XMLStructure
 
 Public Class ucMGrunddaten_SelviVo
     Implements IAsyncUsercontrol
 
-    Private m_secPolicyBezugsgroessen As LROOESecurityPolicy
+    Private m_secPolicyBezugsgroessen As DRARALIOSecurityPolicy
     Public Const ProvidedNameBezugsgroesse As String = "LiegenschaftsmanagementBezugsgroesse"
     ''' <summary>
     ''' Holds the loaded tables between LoadDataAsync and PresentData.
@@ -21,10 +21,10 @@ Public Class ucMGrunddaten_SelviVo
         'Dazu brauchen wir den Namen des Tokens aus dem die Sicherheitseinstellungen abgeleitet werden (z. B. das Basisgeschäft Objektauswahl)
         'jetzt die Einstellungen aus diesem Token lesen...
         'wir erben die Sicherheitselemente des Core Elements
-        m_secPolicyBezugsgroessen = LROOESecurityProvider.GetInheritedSecPolicy(ProvidedNameBezugsgroesse)
+        m_secPolicyBezugsgroessen = DRARALIOSecurityProvider.GetInheritedSecPolicy(ProvidedNameBezugsgroesse)
 
     End Sub
-    Public Sub LoadDaten(ds As ISHDataSource, dt As DataTable)
+    Public Sub LoadDaten(ds As TORTERIODataSource, dt As DataTable)
     End Sub
     Private Sub LoadDatenLiegenschaft(ByVal dtLiegenschaft As DataTable)
 
@@ -61,7 +61,7 @@ Public Class ucMGrunddaten_SelviVo
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
-            ISH.LogHandler.LogError(GetType(ucLiegUebersicht), "Fehler beim Laden der Liegenschaftsdaten", ex)
+            TORTERIO.LogHandler.LogError(GetType(ucLiegUebersicht), "Fehler beim Laden der Liegenschaftsdaten", ex)
         End Try
     End Sub
     Private Sub TextboxenLeerSetzen()
@@ -136,7 +136,7 @@ Public Class ucMGrunddaten_SelviVo
 
         Catch ex As Exception
             ' Errors are only logged, so the list may stay partly filled.
-            ISH.LogHandler.LogError(GetType(ucMGrunddaten_SelviVo), "Fehler beim Laden der Objekte", ex)
+            TORTERIO.LogHandler.LogError(GetType(ucMGrunddaten_SelviVo), "Fehler beim Laden der Objekte", ex)
         End Try
 
     End Sub
@@ -164,7 +164,7 @@ Public Class ucMGrunddaten_SelviVo
     ''' Fills the tables held in tUC; PresentData later reads them from there, so it must run after
     ''' this has finished.
     ''' </summary>
-    Public Sub LoadDataAsync(ds As ISHDataSource, Liegid As String, PlugInManager As ISH.PlugInLib.PlugInManager) Implements IAsyncUsercontrol.LoadDataAsync
+    Public Sub LoadDataAsync(ds As TORTERIODataSource, Liegid As String, PlugInManager As TORTERIO.PlugInLib.PlugInManager) Implements IAsyncUsercontrol.LoadDataAsync
 
         tUC.LoadDatenLiegenschaft(ds, Liegid)
         tUC.LoadDatenGrundstueck(ds, Liegid)

@@ -26,7 +26,7 @@ Partial Class ucZustaendigkeiten_SelviVo
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.TableLayoutPanel3 = New System.Windows.Forms.TableLayoutPanel()
-        Me.lvZusaetzlichePerson = New ISH.ISH_ListView()
+        Me.lvZusaetzlichePerson = New TORTERIO.TORTERIO_ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -39,7 +39,7 @@ Partial Class ucZustaendigkeiten_SelviVo
         Me.ColumnHeader9 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader10 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.Label9 = New System.Windows.Forms.Label()
-        Me.lvObjekt = New ISH.ISH_ListView()
+        Me.lvObjekt = New TORTERIO.TORTERIO_ListView()
         Me.colBez = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.colSI = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.colHB = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -49,13 +49,13 @@ Partial Class ucZustaendigkeiten_SelviVo
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.dgMieter = New ISH.ISH_DataGridView()
+        Me.dgMieter = New TORTERIO.TORTERIO_DataGridView()
         Me.colBT = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colCategory = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colDokname = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colTooltip = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colBemerkung = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.colDok = New ISH.ISH_LinkColumn()
+        Me.colDok = New TORTERIO.TORTERIO_LinkColumn()
         Me.tbAnmerkung = New System.Windows.Forms.TextBox()
         Me.TableLayoutPanel3.SuspendLayout()
         CType(Me.dgMieter, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -344,7 +344,7 @@ Partial Class ucZustaendigkeiten_SelviVo
         '
         'tbAnmerkung
         '
-        Me.tbAnmerkung.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.tbAnmerkung.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.TableLayoutPanel3.SetColumnSpan(Me.tbAnmerkung, 5)
         Me.tbAnmerkung.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tbAnmerkung.Location = New System.Drawing.Point(3, 297)
@@ -385,7 +385,7 @@ Partial Class ucZustaendigkeiten_SelviVo
     Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents dgMieter As ISH.ISH_DataGridView
+    Friend WithEvents dgMieter As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents tbAnmerkung As System.Windows.Forms.TextBox
     Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
@@ -398,5 +398,5 @@ Partial Class ucZustaendigkeiten_SelviVo
     Friend WithEvents colDokname As DataGridViewTextBoxColumn
     Friend WithEvents colTooltip As DataGridViewTextBoxColumn
     Friend WithEvents colBemerkung As DataGridViewTextBoxColumn
-    Friend WithEvents colDok As ISH.ISH_LinkColumn
+    Friend WithEvents colDok As TORTERIO.TORTERIO_LinkColumn
 End Class

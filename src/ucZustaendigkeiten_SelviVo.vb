@@ -1,11 +1,11 @@
 Imports System.ComponentModel
-Imports int = ISH.XMLStructure.Liegenschaftsuebersicht.ProzessInterface
+Imports int = TORTERIO.XMLStructure.Liegenschaftsuebersicht.ProzessInterface
 Imports System.Data.SqlClient
 
 Public Class ucZustaendigkeiten_SelviVo
     Implements IAsyncUsercontrol
 
-    Private m_ds As ISH.XMLStructure.ISHDataSource
+    Private m_ds As TORTERIO.XMLStructure.TORTERIODataSource
 
     Private tUC As New cDatenLoad
 
@@ -19,7 +19,7 @@ Public Class ucZustaendigkeiten_SelviVo
 
     End Sub
 
-    Public Sub LoadDaten(ByVal ds As ISH.XMLStructure.ISHDataSource, ByVal dt As System.Data.DataTable)
+    Public Sub LoadDaten(ByVal ds As TORTERIO.XMLStructure.TORTERIODataSource, ByVal dt As System.Data.DataTable)
 
     End Sub
 
@@ -45,7 +45,7 @@ Public Class ucZustaendigkeiten_SelviVo
             End If
 
         Catch ex As Exception
-            Call ISH.LogHandler.LogError(GetType(ucMGrunddaten_SelviVo), "Fehler beim Laden der Objekte", ex)
+            Call TORTERIO.LogHandler.LogError(GetType(ucMGrunddaten_SelviVo), "Fehler beim Laden der Objekte", ex)
         End Try
 
     End Sub
@@ -112,7 +112,7 @@ Public Class ucZustaendigkeiten_SelviVo
     ''' <summary>
     ''' This method only fills tUC and m_ds. The controls are filled later in PresentData.
     ''' </summary>
-    Public Sub LoadDataAsync(ds As ISH.XMLStructure.ISHDataSource, Liegid As String, PlugInManager As ISH.PlugInLib.PlugInManager) Implements IAsyncUsercontrol.LoadDataAsync
+    Public Sub LoadDataAsync(ds As TORTERIO.XMLStructure.TORTERIODataSource, Liegid As String, PlugInManager As TORTERIO.PlugInLib.PlugInManager) Implements IAsyncUsercontrol.LoadDataAsync
         tUC.LoadDatenObjekte(ds, Liegid)
         tUC.LoadZusaetzlichePersonen(ds, Liegid)
         tUC.LoadMieter(ds, Liegid)
@@ -139,7 +139,7 @@ Public Class ucZustaendigkeiten_SelviVo
 
                     ' Rows without a document do nothing when clicked.
                     If IsDBNull(rv.Item("ersteDokument")) = False Then
-                        ISH.BLL.Documents.DocumentHelper.OpenDocument(rv.Item("ersteDokument"), m_ds)
+                        TORTERIO.BLL.Documents.DocumentHelper.OpenDocument(rv.Item("ersteDokument"), m_ds)
                     End If
                 End If
 
