@@ -71,9 +71,11 @@ Namespace TORTERIO.BLL
         ''' </summary>
         Public Shared Function PivotTable(dt As DataTable, keyColumn As String, pivotColumn As String, valueColumn As String) As DataTable
             Dim result As New DataTable
+            Dim kept As New List(Of String)
             For Each c As DataColumn In dt.Columns
                 If String.Compare(c.ColumnName, pivotColumn, True) <> 0 AndAlso String.Compare(c.ColumnName, valueColumn, True) <> 0 Then
                     result.Columns.Add(c.ColumnName, c.DataType)
+                    kept.Add(c.ColumnName)
                 End If
             Next
             Dim rows As New Dictionary(Of String, DataRow)
@@ -82,8 +84,8 @@ Namespace TORTERIO.BLL
                 Dim target As DataRow = Nothing
                 If Not rows.TryGetValue(key, target) Then
                     target = result.NewRow()
-                    For Each c As DataColumn In result.Columns
-                        target(c.ColumnName) = r(c.ColumnName)
+                    For Each name As String In kept
+                        target(name) = r(name)
                     Next
                     result.Rows.Add(target)
                     rows.Add(key, target)
