@@ -115,7 +115,7 @@ Namespace TORTERIO.BLL
                                                [readOnly] As Boolean, visible As Boolean, format As String, alignment As DataGridViewContentAlignment)
             Dim col As New DataGridViewTextBoxColumn With {
                 .Name = name, .HeaderText = header, .DataPropertyName = dataPropertyName,
-                .MinimumWidth = minWidth, .Width = width, .AutoSizeMode = CType(autoSize, DataGridViewAutoSizeColumnMode),
+                .MinimumWidth = minWidth, .Width = Math.Max(width, minWidth), .AutoSizeMode = CType(autoSize, DataGridViewAutoSizeColumnMode),
                 .ReadOnly = [readOnly], .Visible = visible}
             col.DefaultCellStyle.Format = format
             col.DefaultCellStyle.Alignment = alignment
