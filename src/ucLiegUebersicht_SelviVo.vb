@@ -117,7 +117,7 @@ Public Class ucLiegUebersicht_SelviVo
         Panel9.Controls.Add(m_Browser)
         ' The start page is loaded only if the file exists, and the same check guards later
         ' navigations to m_Url.
-        m_Url = IO.Path.Combine(TORTERIO.PlugInLib.PlugInManager.AppDataPath, "Startpage\index.htm")
+        m_Url = IO.Path.Combine(TORTERIO.PlugInLib.PlugInManager.AppDataPath, "Startpage", "index.htm")
         If (System.IO.File.Exists(m_Url)) Then m_Browser.Navigate(m_Url)
 
         'Add Kategorie
@@ -769,6 +769,10 @@ Public Class ucLiegUebersicht_SelviVo
                     For i As Integer = 0 To arrBrandPNR.Length - 2
                         strIdenBrandPNR = strIdenBrandPNR & TORTERIO.BLL.FMCommon.GetIdentFromPNR(m_datasource, arrBrandPNR(i)) & ","
                     Next
+                    For Each row As DataRow In dt.Rows
+                        row("cafm_betr") = strIdenBtrPNR.TrimEnd(","c)
+                        row("brand_beauf") = strIdenBrandPNR.TrimEnd(","c)
+                    Next
 
                 ElseIf e.DataSetName = "LiegDatenMeldatia" Then
                     Dim dt As DataTable = e.UpdatedData
@@ -962,6 +966,7 @@ Public Class ucLiegUebersicht_SelviVo
                 dtnew.Columns.Add("Bezeichnung2")
                 dtnew.Columns.Add("AZ2")
                 dtnew.Columns.Add("DocName2")
+                dtnew.Columns.Add("DocData2", GetType(Byte()))
                 For i As Integer = 0 To e.UpdatedData.Rows.Count - 1
                     Dim row As DataRow = e.UpdatedData.Rows(i)
                     Dim rownew As DataRow = dtnew.NewRow

@@ -376,3 +376,19 @@ INSERT INTO t_doc_ext (docid, categoryid, wid, rkv_id, az, bezeichnung) VALUES
 (15, 800, 1, '100002-001', '01', 'Mietvertrag Saal'),
 (16, 800, 3, '100002-002', '02', 'Hausordnung Werkstätten'),
 (21, 701, 440, '100001-001', '01', 'Brandschutzplan EG');
+
+------------------------------------------------------------------------------------------------
+-- Report columns (see the end of schema.sql)
+------------------------------------------------------------------------------------------------
+
+UPDATE t_liegenschaft SET cafm_betr = '0001005;0001006;', brand_beauf = '0001003;',
+    bsw = 'BSW1-EG-Mayr Anna,BSW2-OG-Huber Karl' WHERE liegid = '100001';
+UPDATE t_liegenschaft SET cafm_betr = '0001007;', brand_beauf = '0001006;',
+    bsw = 'BSW1-EG-Steiner Maria' WHERE liegid = '100002';
+
+-- PNRs short ('1003' is '0001003'), unknown ('9999'), empty or missing; dates empty or missing.
+INSERT INTO t_brandschutz_begehung (liegid, bs_bewertersb, bs_bewertungsbdate, bs_bewerterbfw, bs_bewertungbfwdate,
+    bs_bewerterom, bs_bewertungomdate) VALUES
+('100001', '1003', '20240315', '0001004', '20240402', '9999', NULL),
+('100001', '0001001', '20250120', NULL, '', '', NULL),
+('100002', '0001007', '20240910', '0001006', '20240915', '0001002', '20241001');

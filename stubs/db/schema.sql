@@ -369,3 +369,22 @@ CREATE TABLE t_doc_ext (
     az           text,
     bezeichnung  text
 );
+
+------------------------------------------------------------------------------------------------
+-- Report columns: what the SelviVo reports (example/reports) read and no other table has
+------------------------------------------------------------------------------------------------
+
+-- PNR lists of the property's operation (cafm_betr) and fire-safety officer (brand_beauf); the
+-- fire-safety wardens (bsw) as ','-separated "area-floor-name" entries.
+ALTER TABLE t_liegenschaft ADD COLUMN cafm_betr text, ADD COLUMN brand_beauf text, ADD COLUMN bsw text;
+
+-- Fire-safety walks: the assessors' PNRs and the dates of their assessments (yyyyMMdd).
+CREATE TABLE t_brandschutz_begehung (
+    liegid               text,
+    bs_bewertersb        text,
+    bs_bewertungsbdate   text,
+    bs_bewerterbfw       text,
+    bs_bewertungbfwdate  text,
+    bs_bewerterom        text,
+    bs_bewertungomdate   text
+);
