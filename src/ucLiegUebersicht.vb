@@ -48,6 +48,8 @@ Public Class ucLiegUebersicht
 
         m_datasource = XMLProject.ActiveProject.GetDataSource(My.Settings.DataSource)
         AddHandler SessionService.SessionValueChanged, AddressOf OnSessionValueChanged
+        ' The event is shared: a disposed view must stop following the tree.
+        AddHandler Disposed, Sub() RemoveHandler SessionService.SessionValueChanged, AddressOf OnSessionValueChanged
 
         For Each uc As IAsyncUsercontrol In panels
             Dim ctl As Control = CType(uc, Control)

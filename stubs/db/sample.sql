@@ -25,7 +25,8 @@ INSERT INTO t_liegenschaft (liegid, wirtschaftskoerper, strasse, hausnr, plz, or
     1800000.00, 1650000.00, 420000.00, '202309010000', '202309010000', '202009150000', 'SAP-100002'),
 ('100003', 'Grünfläche Feldweg', 'Feldweg', '3', '4050', 'Musterstadt', 'Grünfläche', 'Stadt Musterstadt',
     'Grünland', NULL, NULL, NULL, NULL,
-    NULL, NULL, NULL, NULL, NULL, NULL, 'SAP-100003');
+    -- Text dates of the host are '' when there is no date (the plug-in compares them with String.Empty).
+    NULL, NULL, NULL, '', '', '', 'SAP-100003');
 
 INSERT INTO t_objekt (liegid, objid, bez, strasse, hausnr, denkmalgeschuetzt, sicherheitsbeauftragter, errichtungsjahr,
     nutz, eigentuemer, eigentumtext, verwaltung, verwaltungtext, instandhaltung, instandhaltungtext,
