@@ -104,6 +104,31 @@ Public Class PanelJobTests
                      Texts(p, "tbRaumBelegtPro", "tbParkplatzBelegtPro", "tbZylinderPro"))
     End Sub
 
+    ' Job 6: plans from the host's tree, the fire-safety plan from the plan folder, fire-safety records.
+
+    <Fact>
+    Public Sub MFlaechen2_ShowsPlansFromTreeAndFireSafetyPlanFromFolder()
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(IO.Path.Combine(root, "GarlaRen.slnx"))
+            root = IO.Path.GetDirectoryName(root.TrimEnd(IO.Path.DirectorySeparatorChar))
+        Loop
+        TORTERIO.PropertyService.Set(cDatenLoad.FOLDER_PLANARCHIV, "planarchiv")
+        TORTERIO.PropertyService.Set(cDatenLoad.FOLDER_BRANDSCHUTZPLAENE, "brandschutz")
+        Dim manager As New TORTERIO.PlugInLib.PlugInManager
+        manager.Register(GarlaRenHost.FmsBaum.Name, New GarlaRenHost.FmsBaum(IO.Path.Combine(root, "example", "project")))
+        Dim ds = TestHost.Open("SelviVo")
+        Dim p As New ucMFlaechen2
+
+        ' 100002 has no fire-safety plan document, but a plan in its plan folder.
+        p.LoadDataAsync(ds, "100002", manager)
+        p.PresentData()
+        Assert.Equal({"Ja", "Ja", "Ja", "Ja", "Ja", "Ja"}, Texts(p, "tbBestandsplan", "tbSchnitte", "tbAussenanlageplan", "tbAnsichten", "tbBrandschutzplan", "tbBrand"))
+
+        p.LoadDataAsync(ds, "100003", manager)
+        p.PresentData()
+        Assert.Equal({"Nein", "Nein", "Nein", "Nein", "Nein", "Nein"}, Texts(p, "tbBestandsplan", "tbSchnitte", "tbAussenanlageplan", "tbAnsichten", "tbBrandschutzplan", "tbBrand"))
+    End Sub
+
     ' Job 7: responsibilities.
 
     <Fact>

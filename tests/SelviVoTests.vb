@@ -55,8 +55,8 @@ Public Class SelviVoTests
     End Sub
 
     ''' <summary>A designer control of the view.</summary>
-    Private Function Member(Of T)(name As String) As T
-        Return CType(GetType(ucLiegUebersicht_SelviVo).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m_View), T)
+    Private Function Member(Of T)(name As String, Optional view As ucLiegUebersicht_SelviVo = Nothing) As T
+        Return CType(GetType(ucLiegUebersicht_SelviVo).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(If(view, m_View)), T)
     End Function
 
     ''' <summary>Selects the property in the tree and waits until the view has loaded it.</summary>
@@ -140,8 +140,49 @@ Public Class SelviVoTests
         Assert.Equal(220, Member(Of PictureBox)("picBosGrossesBild").Image.Height)
         Assert.True(TestHost.PumpUntil(Function() Member(Of Label)("lbBilderText").Text = "Ansicht von Norden"))
 
+        Assert.StartsWith("!! Achtung !!", Member(Of Label)("lbUmbau").Text)
+
         SelectProperty("100003")
         Assert.Equal("Zurzeit sind keine Bilder zugewiesen", Member(Of FlowLayoutPanel)("FLBilder").Controls.OfType(Of Label)().Single().Text)
+        Assert.Equal("", Member(Of Label)("lbUmbau").Text)
+    End Sub
+
+    <Fact>
+    Public Sub DocumentDialogAddsPictureShownOnNextLoad()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "Neues Bild.png")
+        Using bmp As New Bitmap(40, 30)
+            bmp.Save(file, Imaging.ImageFormat.Png)
+        End Using
+        ' The dialog is modal: while it is open, the test adds the file through it and closes it.
+        Dim addThroughDialog As EventHandler = Sub(s, e)
+                                                   Dim dlg = Application.OpenForms.OfType(Of FDoc)().SingleOrDefault()
+                                                   If dlg Is Nothing Then Return
+                                                   dlg.AddDocument(file)
+                                                   dlg.Close()
+                                               End Sub
+        DRARALIOSecure.DRARALIOSecurityProvider.Policy.AllowWrite = True
+        Dim writer = NewView()
+        Dim window As New Form
+        Try
+            Dim manager As New PlugInManager
+            writer.Pluginmanager = manager
+            window.Show()
+            manager.SetExtensionPoint(Infrastructure.ExtensionPoints.RKVView_ViewerDoc_MainWindow, window)
+            manager.SetExtensionPoint(Infrastructure.ExtensionPoints.RKVView_ViewerDoc_ToolContainer, New Panel)
+            SelectProperty("100003")
+            AddHandler Application.Idle, addThroughDialog
+            Member(Of Button)("cmdAddVorlage", writer).PerformClick()
+            RemoveHandler Application.Idle, addThroughDialog
+
+            SelectProperty("100003")
+            Assert.Single(Member(Of FlowLayoutPanel)("FLBilder").Controls.OfType(Of PictureBox)())
+            Assert.True(TestHost.PumpUntil(Function() Member(Of Label)("lbBilderText").Text = "Neues Bild"))
+        Finally
+            RemoveHandler Application.Idle, addThroughDialog
+            DRARALIOSecure.DRARALIOSecurityProvider.Policy.AllowWrite = False
+            window.Dispose()
+            TestHost.Open().RunQuery("delete from t_doc_ext where rkv_id = '100003'; delete from ixdoc where rkvid = '100003'")
+        End Try
     End Sub
 
     <Fact>
