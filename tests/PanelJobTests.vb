@@ -108,14 +108,10 @@ Public Class PanelJobTests
 
     <Fact>
     Public Sub MFlaechen2_ShowsPlansFromTreeAndFireSafetyPlanFromFolder()
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until IO.File.Exists(IO.Path.Combine(root, "GarlaRen.slnx"))
-            root = IO.Path.GetDirectoryName(root.TrimEnd(IO.Path.DirectorySeparatorChar))
-        Loop
         TORTERIO.PropertyService.Set(cDatenLoad.FOLDER_PLANARCHIV, "planarchiv")
         TORTERIO.PropertyService.Set(cDatenLoad.FOLDER_BRANDSCHUTZPLAENE, "brandschutz")
         Dim manager As New TORTERIO.PlugInLib.PlugInManager
-        manager.Register(GarlaRenHost.FmsBaum.Name, New GarlaRenHost.FmsBaum(IO.Path.Combine(root, "example", "project")))
+        manager.Register(GarlaRenHost.FmsBaum.Name, New GarlaRenHost.FmsBaum(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "project")))
         Dim ds = TestHost.Open("SelviVo")
         Dim p As New ucMFlaechen2
 

@@ -21,12 +21,9 @@ Public Class SelviVoTests
     Public Sub New()
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         TestHost.Open("SelviVo")
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until IO.File.Exists(IO.Path.Combine(root, "GarlaRen.slnx"))
-            root = IO.Path.GetDirectoryName(root.TrimEnd(IO.Path.DirectorySeparatorChar))
-        Loop
-        PlugInManager.ReportsPath = IO.Path.Combine(root, "example", "reports")
-        PlugInManager.AppDataPath = IO.Path.Combine(root, "example", "appdata")
+        ' The example host's report definitions and application data, copied beside the tests.
+        PlugInManager.ReportsPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "reports")
+        PlugInManager.AppDataPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "appdata")
         m_View = NewView()
         Dim manager As New PlugInManager
         m_View.Pluginmanager = manager
