@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Threading
 Imports GarlaRen
 Imports TORTERIO.PlugInLib
 Imports TORTERIO.BLL.DRARALIO
@@ -19,7 +18,6 @@ Public Class SelviVoTests
     Private ReadOnly m_View As ucLiegUebersicht_SelviVo
 
     Public Sub New()
-        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         TestHost.Open("SelviVo")
         ' The example host's report definitions and application data, copied beside the tests.
         PlugInManager.ReportsPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "reports")

@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports TORTERIO.PlugInLib
 Imports TORTERIO.BLL.FmsTreeNodes
 
@@ -10,7 +9,6 @@ Public Class StartTests
 
     <Fact>
     Public Sub HostLoadsPlugInAndShowsSelviVoOverviewInViewerWindow()
-        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         TestHost.Open("SelviVo")
         Dim manager As New PlugInManager
         Dim loader As IPlugIn = Assert.Single(manager.LoadPlugIns(GetType(GarlaRen.LiegLoader).Assembly.Location))

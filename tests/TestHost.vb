@@ -8,6 +8,8 @@ Public Module TestHost
 
     ''' <summary>Opens the project with the data source and sets the customer; returns the data source.</summary>
     Public Function Open(Optional customer As String = "SelviVo") As TORTERIODataSource
+        ' The background loads report back to this thread, as to the host's UI thread.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Dim project As New XMLProject
         project.DataSources(DataSourceName) = New TORTERIODataSource(TORTERIODataSource.DefaultConnectionString())
         XMLProject.ActiveProject = project
