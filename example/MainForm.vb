@@ -1,6 +1,7 @@
 ' Example host: stands in for the host program's main window: the "FMS Baum" tree on the left, the
 ' viewer window with its tool container (the host's graphic) on the right. It loads GarlaRen.dll
-' through the PlugInManager, publishes the extension points and the tree's selections.
+' through the PlugInManager, publishes the extension points and the tree's selections, and selects
+' the folder the plug-in asks for.
 Imports System.IO
 Imports TORTERIO
 Imports TORTERIO.BLL.FmsTreeNodes
@@ -39,9 +40,13 @@ Public Class MainForm
         m_Manager.SetExtensionPoint(ExtensionPoints.RKVView_ViewerDoc_MainWindow, viewer)
         m_Manager.SetExtensionPoint(ExtensionPoints.RKVView_ViewerDoc_ToolContainer, toolContainer)
         m_Manager.Register(FmsBaum.Name, New FmsBaum(projectFolder))
+        AddHandler SessionService.SessionValueChanged, AddressOf OnSessionValueChanged
     End Sub
 
-    ''' <summary>Root node (pid 0), one "lieg" node per property, each with a "gesch" node and a link node.</summary>
+    ''' <summary>
+    ''' Root node (pid 0), one "lieg" node per property, each with a "gesch" node, a link node and
+    ''' the folders the plug-in selects.
+    ''' </summary>
     Private Sub FillTree()
         Dim root = m_Tree.Nodes.Add("FMS Baum")
         root.Tag = New cFMSTreeNode With {.ImageKey = "root", .pid = 0}
@@ -54,6 +59,9 @@ Public Class MainForm
             ' The plug-in fills in liegid and lieg4stellen from the RKVId.
             lieg.Nodes.Add("Planarchiv (Web)").Tag = New cFMSTreeLinkNode With {
                 .Expression = "Verweis:'https://plaene.example/liegid/lieg4stellen/index.htm'", .RKVId = liegid & "-001", .ClassId = 0}
+            For Each folder In {"_PLAN (PDF)", "planarchiv", "BILDERARCHIV"}
+                lieg.Nodes.Add(folder).Tag = New cFMSTreeNode With {.ImageKey = "ordner", .RKVId = liegid, .pid = 2}
+            Next
         Next
         root.Expand()
     End Sub
@@ -72,7 +80,22 @@ Public Class MainForm
         SessionService.Set(Me, "FMSTree_DoubleClickedNode", e.Node.Tag)
     End Sub
 
+    ''' <summary>"LIEGUERBERSICHT_Select_FMSTree_LiegFolder" = "&lt;liegid&gt;;&lt;folder&gt;": selects that folder of the property.</summary>
+    Private Sub OnSessionValueChanged(sender As Object, e As SessionValueChangedEventArgs)
+        If e.Key <> "LIEGUERBERSICHT_Select_FMSTree_LiegFolder" Then Return
+        Dim parts As String() = e.NewValue.ToString().Split(";"c)
+        BeginInvoke(Sub()
+                        For Each lieg As TreeNode In m_Tree.Nodes(0).Nodes
+                            If CType(lieg.Tag, cFMSTreeNode).RKVId <> parts(0) Then Continue For
+                            For Each folder As TreeNode In lieg.Nodes
+                                If folder.Text = parts(1) Then m_Tree.SelectedNode = folder
+                            Next
+                        Next
+                    End Sub)
+    End Sub
+
     Private Sub MainForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        RemoveHandler SessionService.SessionValueChanged, AddressOf OnSessionValueChanged
         For Each p As IPlugIn In m_PlugIns
             p.ShutDownPlugIn()
         Next

@@ -1,6 +1,8 @@
 ' Example host: stands in for the facility-management host program. It sets the host's settings,
-' opens the project with its data source and shows the main window, which loads the plug-in.
+' signs in a user, opens the project with its data source and shows the main window, which loads
+' the plug-in.
 Imports System.IO
+Imports DRARALIOSecure
 Imports TORTERIO
 Imports TORTERIO.PlugInLib
 Imports TORTERIO.XMLStructure
@@ -22,6 +24,10 @@ Module Program
         PropertyService.Set("RKVView.FMSTree.FOLDER_BRANDSCHUTZPLAENE", "brandschutz")
         PlugInManager.AppDataPath = Path.Combine(exeDir, "appdata")
         PlugInManager.ReportsPath = Path.Combine(exeDir, "reports")
+
+        ' The signed-in user: may write and sees values kept for group level 500 and below.
+        DRARALIOSecurityProvider.Policy.AllowWrite = True
+        DRARALIOSecurityProvider.Policy.GroupLevel = 500
 
         ' The open project with the data source the plug-in names in its setting DataSource.
         XMLProject.ActiveProject = New XMLProject
