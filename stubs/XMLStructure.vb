@@ -141,17 +141,21 @@ Namespace TORTERIO.XMLStructure
             Return Char.IsLetterOrDigit(c) OrElse c = "_"c OrElse c = "@"c OrElse c = "#"c OrElse c = "$"c
         End Function
 
+        ''' <summary>Whether the keyword stands at pos as a whole word in code.</summary>
+        Private Shared Function IsKeywordAt(sql As String, kind As Byte(), pos As Integer, word As String) As Boolean
+            Dim endPos As Integer = pos + word.Length
+            Return endPos <= sql.Length AndAlso kind(pos) = CH_CODE AndAlso
+                   String.Compare(sql, pos, word, 0, word.Length, StringComparison.OrdinalIgnoreCase) = 0 AndAlso
+                   (pos = 0 OrElse Not IsWordChar(sql(pos - 1))) AndAlso
+                   (endPos >= sql.Length OrElse Not IsWordChar(sql(endPos)))
+        End Function
+
         ''' <summary>Positions where the keyword stands as a whole word in code.</summary>
         Private Shared Function FindKeywords(sql As String, kind As Byte(), word As String) As List(Of Integer)
             Dim result As New List(Of Integer)
             Dim pos As Integer = sql.IndexOf(word, 0, StringComparison.OrdinalIgnoreCase)
             While pos >= 0
-                Dim endPos As Integer = pos + word.Length
-                If kind(pos) = CH_CODE AndAlso
-                   (pos = 0 OrElse Not IsWordChar(sql(pos - 1))) AndAlso
-                   (endPos >= sql.Length OrElse Not IsWordChar(sql(endPos))) Then
-                    result.Add(pos)
-                End If
+                If IsKeywordAt(sql, kind, pos, word) Then result.Add(pos)
                 pos = sql.IndexOf(word, pos + 1, StringComparison.OrdinalIgnoreCase)
             End While
             Return result
@@ -268,9 +272,7 @@ Namespace TORTERIO.XMLStructure
                 Next
                 If openIdx < 0 Then Continue Do
                 Dim selIdx As Integer = SkipBlanks(s, kind, openIdx + 1)
-                If selIdx + 6 > s.Length OrElse
-                   Not String.Equals(s.Substring(selIdx, 6), "select", StringComparison.OrdinalIgnoreCase) OrElse
-                   (selIdx + 6 < s.Length AndAlso IsWordChar(s(selIdx + 6))) Then Continue Do
+                If Not IsKeywordAt(s, kind, selIdx, "select") Then Continue Do
                 Dim listStart As Integer = selIdx + 6
 
                 ' The FROM of this sub-select: the first one at its own parenthesis level.
@@ -282,10 +284,7 @@ Namespace TORTERIO.XMLStructure
                         depth += 1
                     ElseIf s(i) = ")"c Then
                         depth -= 1
-                    ElseIf depth = 0 AndAlso (s(i) = "f"c OrElse s(i) = "F"c) AndAlso i + 4 <= s.Length AndAlso
-                           String.Equals(s.Substring(i, 4), "from", StringComparison.OrdinalIgnoreCase) AndAlso
-                           (i = 0 OrElse Not IsWordChar(s(i - 1))) AndAlso
-                           (i + 4 >= s.Length OrElse Not IsWordChar(s(i + 4))) Then
+                    ElseIf depth = 0 AndAlso IsKeywordAt(s, kind, i, "from") Then
                         fromIdx = i
                         Exit For
                     End If
