@@ -66,10 +66,14 @@ Public Class MainForm
         root.Expand()
     End Sub
 
+    ''' <summary>The "lieg" node of the property, or Nothing.</summary>
+    Private Function PropertyNode(liegid As String) As TreeNode
+        Return m_Tree.Nodes(0).Nodes.Cast(Of TreeNode)().FirstOrDefault(Function(n) CType(n.Tag, cFMSTreeNode).RKVId = liegid)
+    End Function
+
     Private Sub MainForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        For Each node As TreeNode In m_Tree.Nodes(0).Nodes
-            If CType(node.Tag, cFMSTreeNode).RKVId = m_StartLiegID Then m_Tree.SelectedNode = node
-        Next
+        Dim node As TreeNode = PropertyNode(m_StartLiegID)
+        If node IsNot Nothing Then m_Tree.SelectedNode = node
     End Sub
 
     Private Sub m_Tree_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles m_Tree.AfterSelect
@@ -85,11 +89,10 @@ Public Class MainForm
         If e.Key <> "LIEGUERBERSICHT_Select_FMSTree_LiegFolder" Then Return
         Dim parts As String() = e.NewValue.ToString().Split(";"c)
         BeginInvoke(Sub()
-                        For Each lieg As TreeNode In m_Tree.Nodes(0).Nodes
-                            If CType(lieg.Tag, cFMSTreeNode).RKVId <> parts(0) Then Continue For
-                            For Each folder As TreeNode In lieg.Nodes
-                                If folder.Text = parts(1) Then m_Tree.SelectedNode = folder
-                            Next
+                        Dim lieg As TreeNode = PropertyNode(parts(0))
+                        If lieg Is Nothing Then Return
+                        For Each folder As TreeNode In lieg.Nodes
+                            If folder.Text = parts(1) Then m_Tree.SelectedNode = folder
                         Next
                     End Sub)
     End Sub
