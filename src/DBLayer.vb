@@ -406,12 +406,12 @@ Public Class DBLayer
             Dim grstvonliegenschaft As Double
             For Each drw As DataRow In dtKG.Rows
                 ' Each id is added once and followed by "; ". Example: GSTNR rows 12, 12, 34
-                ' give "12; 34; ". The check looks for the id followed by ';' anywhere in the
-                ' text built so far.
-                If Not grstnrs.Contains(drw("GSTNR") & ";") Then
+                ' give "12; 34; ". The check looks for the whole id, between "; " and ';', in
+                ' the text built so far, so 12 after 112 is still added.
+                If Not ("; " & grstnrs).Contains("; " & drw("GSTNR") & ";") Then
                     grstnrs &= drw("GSTNR") & "; "
                 End If
-                If Not ezs.Contains(drw("EZNR") & ";") Then
+                If Not ("; " & ezs).Contains("; " & drw("EZNR") & ";") Then
                     ezs &= drw("EZNR") & "; "
                 End If
                 ' SumFLAECHE is never NULL here. Each group holds at least its own parcel row,
@@ -440,7 +440,7 @@ Public Class DBLayer
             End If
             ' m_Kunde is lower-cased before the comparison, so any casing of the key matches.
             ' A Nothing value throws, and the Catch then makes the method return Nothing.
-            If LiegLoader.m_Kunde.ToLower = "selvivo" Then
+            If dtLieg.Rows.Count > 0 AndAlso LiegLoader.m_Kunde.ToLower = "selvivo" Then
                 Dim dtVST As DataTable = GetVSTFlaechen(ds, LiegID)
                 If dtVST IsNot Nothing Then
                     ' GetVSTFlaechen aggregates without GROUP BY, so it returns exactly one

@@ -391,6 +391,7 @@ Public Class cDatenLoad
             r("Schnitte") = "Nein"
             r("Aussenanlageplan") = "Nein"
             r("Ansichten") = "Nein"
+            r("Brandschutzplaene") = "Nein"
             Dim documents = PlugInManager.QueryInformation("liegid:" + LiegID, "FMS Baum", "ThemeReportFiles")
             If documents IsNot Nothing Then
                 ' QueryInformation can hand back an Exception as its result instead of throwing.

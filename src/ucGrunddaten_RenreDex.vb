@@ -102,7 +102,7 @@ Public Class ucGrunddaten_RenreDex
                     tbBesonderes.Text = .Item("besonderes").ToString()
 
                     'Verkehrswert
-                    If .Item("datum_verk") <> String.Empty Then
+                    If .Item("datum_verk").ToString <> String.Empty Then
                         ' "00" is appended before FromX14Date reads the value; when the date is
                         ' empty the box keeps its previous text.
                         Dim datum As Date = FMCommon.FromX14Date(.Item("datum_verk").ToString + "00")
@@ -110,7 +110,7 @@ Public Class ucGrunddaten_RenreDex
                     End If
 
                     'Restbuchwert
-                    If .Item("datum_grund") <> String.Empty Then
+                    If .Item("datum_grund").ToString <> String.Empty Then
                         Dim datum As Date = FMCommon.FromX14Date(.Item("datum_grund").ToString + "00")
                         tbDTRestbuchwert.Text = FMCommon.ToReadableDate(datum)
                     End If

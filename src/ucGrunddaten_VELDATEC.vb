@@ -80,11 +80,11 @@ Public Class ucGrunddaten_VELDATEC
             tbGrundbuch.Text = ""
             tbGrundstuecke.Text = ""
 
-            ' If a row throws, the loop stops and the empty catch keeps the plots listed so far,
-            ' while the area box stays empty.
+            ' If a row throws, the loop stops and the catch logs it and keeps the plots listed so
+            ' far, while the area box stays empty.
             For Each r As DataRow In dt.Rows
 
-                If tbGrundstuecke.Text.Contains((r.Item("GSTNR") & ";")) = False Then
+                If tbGrundstuecke.Text.Contains(("GSTNR:" & r.Item("GSTNR") & ",")) = False Then
 
                     tbGrundstuecke.Text &= " GSTNR:" & r.Item("GSTNR") & ",EZNR:" & r.Item("eznr") & "; "
                 Else 'Grundstücke, die doppelt vorkommen, unterdrücken
@@ -102,7 +102,7 @@ Public Class ucGrunddaten_VELDATEC
             tbGrundbuch.Text = Format(decFlaeche, "N0") & " m²"
 
         Catch ex As Exception
-
+            LogHandler.LogError(GetType(ucGrunddaten_VELDATEC), "Fehler beim Laden der Grundstücke", ex)
         End Try
 
     End Sub
@@ -159,6 +159,7 @@ Public Class ucGrunddaten_VELDATEC
         IEProcess = New System.Diagnostics.Process()
         IEProcess.StartInfo = startInfo
         IEProcess.Start()
+        IEProcess.Dispose()
     End Sub
 
 

@@ -72,7 +72,7 @@ Public Class ucLiegUebersicht_SelviVo
 
 
         ' Only the exact value "SelviVo" switches to the customer-specific layout, logo and
-        ' Grunddaten control; the default is "DRARALIO".
+        ' Grunddaten control; the default is "DRARALIO", and other customers get ucMGrunddaten.
         m_Kunde = TORTERIO.PropertyService.Get(Of String)("RKVView.Costumer", "DRARALIO")
         If m_Kunde = "SelviVo" Then
             Dim ucGRD As New ucMGrunddaten_SelviVo
@@ -89,6 +89,10 @@ Public Class ucLiegUebersicht_SelviVo
             Me.TableLayoutPanel1.RowStyles(7).Height = "80"
             Me.TableLayoutPanel1.RowStyles(8).Height = "135"
             Me.PictureBox1.Image = My.Resources.logoStadtMeldatia
+        Else
+            Dim ucGRD As New ucMGrunddaten
+            ucGRD.Dock = DockStyle.Fill
+            m_ucGrunddaten = ucGRD
         End If
         ' m_list order is the load and presentation order in the worker, and every entry must also
         ' be a Control for the panel placement.
@@ -250,8 +254,8 @@ Public Class ucLiegUebersicht_SelviVo
     ''' <summary>
     ''' Runs on the UI thread for every ReportProgress call of the worker, and the UserState decides
     ''' the action. A cDatenLoad sets the conversion warning. A data control triggers PresentData on
-    ''' the list entry of that type. A List(Of PictureBox) replaces the thumbnails, and a Label
-    ''' means the property has no pictures.
+    ''' the list entry of that type. A List(Of PictureBox) replaces the thumbnails and shows the
+    ''' first as the large picture, and a Label means the property has no pictures.
     ''' </summary>
     Private Sub BWLoadAsync_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BWLoadAsync.ProgressChanged
         ' cDatenLoad is matched by its full type name, so moving it out of namespace GarlaRen
@@ -321,6 +325,11 @@ Public Class ucLiegUebersicht_SelviVo
                 For Each PB As PictureBox In lstPb
                     FLBilder.Controls.Add(PB)
                 Next
+                'take the first picture as largest Picture
+                If lstPb.Count > 0 Then
+                    picBosGrossesBild.Image = lstPb(0).Tag(0)
+                    picBosGrossesBild.Tag = lstPb(0).Tag(2)
+                End If
             ElseIf TypeOf e.UserState Is System.Windows.Forms.Label Then
                 FLBilder.Controls.Clear()
                 Me.TableLayoutPanel1.RowStyles(0).Height = CSng(m_zeilenhoehe)
@@ -406,10 +415,7 @@ Public Class ucLiegUebersicht_SelviVo
                             ' handler: index 0 is the image scaled to 220 pixels high, 1 the
                             ' description, 2 the file path.
                             pic.Tag = l
-                            'take the first picture as largest Picture
                             If counter = 0 Then
-                                picBosGrossesBild.Image = pic.Tag(0)
-                                picBosGrossesBild.Tag = pic.Tag(2)
                                 ' Only the first thumbnail gets the Paint handler, which copies
                                 ' its description into lbBilderText whenever it is painted.
                                 AddHandler pic.Paint, New System.Windows.Forms.PaintEventHandler(AddressOf DrawText)
@@ -431,11 +437,8 @@ Public Class ucLiegUebersicht_SelviVo
                             l.Add(row("bezeichnung").ToString)
                             l.Add(filepath)
                             pic.Tag = l
-                            'take the first picture as largest Picture
 
                             If counter = 0 Then
-                                picBosGrossesBild.Image = pic.Tag(0)
-                                picBosGrossesBild.Tag = pic.Tag(2)
                                 AddHandler pic.Paint, New System.Windows.Forms.PaintEventHandler(AddressOf DrawText)
                             End If
 
@@ -443,10 +446,9 @@ Public Class ucLiegUebersicht_SelviVo
                             lstPB.Add(pic)
                         End If
                     End If
-                    ' The counter also counts rows whose file is missing. If the first row's file
-                    ' does not exist, no thumbnail becomes the large picture and picBosGrossesBild
-                    ' stays empty.
-                    counter = counter + 1
+                    ' The counter is the number of thumbnails so far, so rows whose file is missing
+                    ' do not keep the first existing picture from getting the caption.
+                    counter = lstPB.Count
                 Next
                 ' ProgressChanged applies this to row 0 on the UI thread: 250 with pictures, 160
                 ' without.
@@ -455,8 +457,8 @@ Public Class ucLiegUebersicht_SelviVo
             Else
                 'linken teil ausblenden, wenn keine bilder zugewiesen
                 Dim lbl0 As New System.Windows.Forms.Label
-                BWLoadAsync.ReportProgress(0, lbl0)
                 Me.m_zeilenhoehe = 160
+                BWLoadAsync.ReportProgress(0, lbl0)
             End If
         Catch ex As Exception
             LogHandler.LogError(GetType(ucLiegUebersicht), "Fehler beim Laden der Bilder", ex)
@@ -475,8 +477,11 @@ Public Class ucLiegUebersicht_SelviVo
             pic1 = New Bitmap(SourceImage)
 
             picNewWidth = CInt(CDec(NewHeight / pic1.Height) * pic1.Width)
+            pic1.Dispose()
 
-            bmp1 = New Bitmap(Image.FromFile(SourceImage), picNewWidth, NewHeight)
+            Using source As Image = Image.FromFile(SourceImage)
+                bmp1 = New Bitmap(source, picNewWidth, NewHeight)
+            End Using
             Return bmp1
         Catch ex As Exception
             LogHandler.LogError(GetType(ucLiegUebersicht), "Fehler beim Ändern der Bildgröße." & ex.Message, ex)
@@ -815,8 +820,8 @@ Public Class ucLiegUebersicht_SelviVo
                         ' which replaces the dataset.
                         row = dt.Rows(0)
                         For Each r As DataRow In dt.Rows
-                            If Not strGST.Contains(r("GSTNR") & ";") Then strGST = strGST & r("GSTNR") & "; "
-                            If Not strEZ.Contains(r("EZNR") & ";") Then strEZ = strEZ & r("EZNR") & "; "
+                            If Not ("; " & strGST).Contains("; " & r("GSTNR") & ";") Then strGST = strGST & r("GSTNR") & "; "
+                            If Not ("; " & strEZ).Contains("; " & r("EZNR") & ";") Then strEZ = strEZ & r("EZNR") & "; "
                             sum = sum + r("SumFLAECHE")
                         Next
                         row("EZNR") = strEZ
@@ -953,7 +958,7 @@ Public Class ucLiegUebersicht_SelviVo
 
                     Dim ms As New System.IO.MemoryStream
                     bmpnew.Save(ms, Imaging.ImageFormat.Jpeg)
-                    Dim b(CInt(ms.Length)) As Byte
+                    Dim b(CInt(ms.Length) - 1) As Byte
                     ms.Position = 0
                     ms.Read(b, 0, b.Length)
                     ms.Dispose()

@@ -80,6 +80,7 @@ Public Class ucMGrunddaten_SelviVo
         tbGFZBestand.Text = ""
         tbNebenadresse.Text = ""
         tbLGVST.Text = ""
+        tbLiegWidmung.Text = ""
     End Sub
     Private Sub LoadGrundstuecke(ByVal dtGrundstuecke As DataTable)
 

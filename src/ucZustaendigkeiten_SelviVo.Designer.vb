@@ -261,6 +261,7 @@ Partial Class ucZustaendigkeiten_SelviVo
         Me.dgMieter.AllowUserToDeleteRows = False
         Me.dgMieter.AllowUserToResizeRows = False
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.Cornsilk
+        Me.dgMieter.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
         Me.dgMieter.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.dgMieter.BackgroundColor = System.Drawing.Color.White
@@ -272,6 +273,7 @@ Partial Class ucZustaendigkeiten_SelviVo
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(185, Byte), Integer), CType(CType(151, Byte), Integer))
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgMieter.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.dgMieter.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgMieter.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colBT, Me.colCategory, Me.colDokname, Me.colTooltip, Me.colBemerkung, Me.colDok})
         Me.TableLayoutPanel3.SetColumnSpan(Me.dgMieter, 5)
@@ -282,6 +284,7 @@ Partial Class ucZustaendigkeiten_SelviVo
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgMieter.DefaultCellStyle = DataGridViewCellStyle3
         Me.dgMieter.EnableHeadersVisualStyles = False
         Me.dgMieter.Location = New System.Drawing.Point(0, 431)
         Me.dgMieter.Margin = New System.Windows.Forms.Padding(0)

@@ -107,6 +107,8 @@ Public Class ucZustaendigkeiten_SelviVo
     Public Sub ClearData() Implements IAsyncUsercontrol.ClearData
         lvObjekt.Items.Clear()
         lvZusaetzlichePerson.Items.Clear()
+        dgMieter.DataSource = Nothing
+        tbAnmerkung.Text = ""
     End Sub
 
     ''' <summary>
@@ -145,7 +147,7 @@ Public Class ucZustaendigkeiten_SelviVo
 
             End If
         Catch ex As Exception
-
+            TORTERIO.LogHandler.ShowError(GetType(ucZustaendigkeiten_SelviVo), "Fehler beim Öffnen des Dokuments", ex)
         End Try
     End Sub
 

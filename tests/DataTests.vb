@@ -34,6 +34,10 @@ Public Class DataTests
         ' Traffic rooms 40 + 12.5 of 211 (the blank r_vst does not count).
         Assert.Equal(FormatNumber((211 - 52.5) / 211 * 100, 2), row("VSTLieg"))
 
+        ' 900 after 1900 and 501 after 1501 are ids of their own.
+        row = DBLayer.GetDatenLiegenschaft(ds, "100002").Rows(0)
+        Assert.Equal({"1900; 900; ", "1501; 501; "}, {row("EZ"), row("GRSTNR")})
+
         TestHost.Open("RenreDex")
         Assert.Equal("", DBLayer.GetDatenLiegenschaft(ds, "100001").Rows(0)("VSTLieg").ToString)
     End Sub

@@ -63,6 +63,11 @@ Public Class PanelJobTests
             policy.GroupLevel = 501
             p.PresentData()
             Assert.Equal({"0", "0"}, Texts(p, "tbVerkehrswert", "tbRestbuchwert"))
+
+            ' 100003 has no valuation dates (NULL): their boxes stay empty, and no error is shown.
+            p.ClearData()
+            Assert.Equal(0, TestHost.MessageBoxesShownBy(Sub() Loaded(p, ds, "100003")))
+            Assert.Equal({"0", "", ""}, Texts(p, "tbVerkehrswert", "tbDTVerkehrswert", "tbDTRestbuchwert"))
         Finally
             policy.GroupLevel = level
         End Try
@@ -159,8 +164,10 @@ Public Class PanelJobTests
             Dim temp As String = TORTERIO.Utilites.Info.TempFolder
             Dim before As New HashSet(Of String)(IO.Directory.GetFiles(temp, "*.txt"))
 
-            GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).
-                Invoke(dg, {New DataGridViewCellEventArgs(dg.Columns("colDok").Index, 0)})
+            ' The saved file is then opened with the machine's program for it; where there is none,
+            ' the control shows the error, and that box is closed here.
+            TestHost.MessageBoxesShownBy(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+                Invoke(dg, {New DataGridViewCellEventArgs(dg.Columns("colDok").Index, 0)}))
 
             Dim saved = IO.Directory.GetFiles(temp, "*.txt").Where(Function(f) Not before.Contains(f) AndAlso IO.File.ReadAllBytes(f).SequenceEqual(expected)).ToList()
             saved.ForEach(Sub(f) IO.File.Delete(f))

@@ -22,17 +22,23 @@ Public Class SelviVoTests
         ' The example host's report definitions and application data, copied beside the tests.
         PlugInManager.ReportsPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "reports")
         PlugInManager.AppDataPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "appdata")
-        m_View = NewView()
-        Dim manager As New PlugInManager
-        m_View.Pluginmanager = manager
-        m_Window.Show()
-        manager.SetExtensionPoint(Infrastructure.ExtensionPoints.RKVView_ViewerDoc_MainWindow, m_Window)
-        manager.SetExtensionPoint(Infrastructure.ExtensionPoints.RKVView_ViewerDoc_ToolContainer, New Panel)
+        m_View = ShownView(m_Window)
     End Sub
 
     Private Function NewView() As ucLiegUebersicht_SelviVo
         Dim view As New ucLiegUebersicht_SelviVo
         m_Views.Add(view)
+        Return view
+    End Function
+
+    ''' <summary>A new view, handed a plug-in manager that publishes the shown viewer window.</summary>
+    Private Function ShownView(window As Form) As ucLiegUebersicht_SelviVo
+        Dim view = NewView()
+        Dim manager As New PlugInManager
+        view.Pluginmanager = manager
+        window.Show()
+        manager.SetExtensionPoint(Infrastructure.ExtensionPoints.RKVView_ViewerDoc_MainWindow, window)
+        manager.SetExtensionPoint(Infrastructure.ExtensionPoints.RKVView_ViewerDoc_ToolContainer, New Panel)
         Return view
     End Function
 
@@ -55,9 +61,9 @@ Public Class SelviVoTests
     End Function
 
     ''' <summary>Selects the property in the tree and waits until the view has loaded it.</summary>
-    Private Sub SelectProperty(liegid As String)
+    Private Sub SelectProperty(liegid As String, Optional view As ucLiegUebersicht_SelviVo = Nothing)
         TORTERIO.SessionService.Set(Nothing, "FMSTree_SelectedNode", New cFMSTreeNode With {.ImageKey = "lieg", .RKVId = liegid})
-        Assert.True(TestHost.PumpUntil(Function() Not Member(Of ComponentModel.BackgroundWorker)("BWLoadAsync").IsBusy AndAlso Member(Of FlowLayoutPanel)("FLBilder").Controls.Count > 0))
+        Assert.True(TestHost.PumpUntil(Function() Not Member(Of ComponentModel.BackgroundWorker)("BWLoadAsync", view).IsBusy AndAlso Member(Of FlowLayoutPanel)("FLBilder", view).Controls.Count > 0))
     End Sub
 
     ''' <summary>Opens the report through its menu item for property 100001; returns its tables.</summary>
@@ -130,7 +136,16 @@ Public Class SelviVoTests
 
     <Fact>
     Public Sub PicturesLoadWithLargePictureAndCaption()
-        SelectProperty("100001")
+        SelectProperty("100003")
+        ' The worker hands the pictures to the UI thread: a shown control it touched itself would
+        ' throw.
+        Dim checked As Boolean = Control.CheckForIllegalCrossThreadCalls
+        Control.CheckForIllegalCrossThreadCalls = True
+        Try
+            SelectProperty("100001")
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = checked
+        End Try
         Assert.Equal(3, Member(Of FlowLayoutPanel)("FLBilder").Controls.OfType(Of PictureBox)().Count())
         Assert.Equal(220, Member(Of PictureBox)("picBosGrossesBild").Image.Height)
         Assert.True(TestHost.PumpUntil(Function() Member(Of Label)("lbBilderText").Text = "Ansicht von Norden"))
@@ -156,14 +171,9 @@ Public Class SelviVoTests
                                                    dlg.Close()
                                                End Sub
         DRARALIOSecure.DRARALIOSecurityProvider.Policy.AllowWrite = True
-        Dim writer = NewView()
         Dim window As New Form
+        Dim writer = ShownView(window)
         Try
-            Dim manager As New PlugInManager
-            writer.Pluginmanager = manager
-            window.Show()
-            manager.SetExtensionPoint(Infrastructure.ExtensionPoints.RKVView_ViewerDoc_MainWindow, window)
-            manager.SetExtensionPoint(Infrastructure.ExtensionPoints.RKVView_ViewerDoc_ToolContainer, New Panel)
             SelectProperty("100003")
             AddHandler Application.Idle, addThroughDialog
             Member(Of Button)("cmdAddVorlage", writer).PerformClick()
@@ -178,6 +188,17 @@ Public Class SelviVoTests
             window.Dispose()
             TestHost.Open().RunQuery("delete from t_doc_ext where rkv_id = '100003'; delete from ixdoc where rkvid = '100003'")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub OtherCustomerGetsGenericMasterData()
+        TestHost.Open("Musterkunde")
+        Using window As New Form
+            Dim view = ShownView(window)
+            SelectProperty("100001", view)
+            Dim grunddaten = Member(Of TableLayoutPanel)("Panel1", view).Controls.OfType(Of ucMGrunddaten)().Single()
+            Assert.Equal("100001", grunddaten.Controls.Find("tbLiegID", True)(0).Text)
+        End Using
     End Sub
 
     <Fact>

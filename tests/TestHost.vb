@@ -18,6 +18,24 @@ Public Module TestHost
         Return project.GetDataSource(DataSourceName)
     End Function
 
+    ''' <summary>Runs the action, closing each message box it shows; returns how many it showed.</summary>
+    Public Function MessageBoxesShownBy(action As Action) As Integer
+        Dim shown As Integer = 0
+        Dim closeBoxes As EventHandler = Sub(s, e)
+                                             For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                                 shown += 1
+                                                 box.Close()
+                                             Next
+                                         End Sub
+        AddHandler Application.Idle, closeBoxes
+        Try
+            action()
+        Finally
+            RemoveHandler Application.Idle, closeBoxes
+        End Try
+        Return shown
+    End Function
+
     ''' <summary>Pumps the message loop until the condition holds or the time is up.</summary>
     Public Function PumpUntil(condition As Func(Of Boolean), Optional seconds As Integer = 60) As Boolean
         Dim until As Date = Date.Now.AddSeconds(seconds)

@@ -25,8 +25,7 @@ INSERT INTO t_liegenschaft (liegid, wirtschaftskoerper, strasse, hausnr, plz, or
     1800000.00, 1650000.00, 420000.00, '202309010000', '202309010000', '202009150000', 'SAP-100002'),
 ('100003', 'Grünfläche Feldweg', 'Feldweg', '3', '4050', 'Musterstadt', 'Grünfläche', 'Stadt Musterstadt',
     'Grünland', NULL, NULL, NULL, NULL,
-    -- Text dates of the host are '' when there is no date (the plug-in compares them with String.Empty).
-    NULL, NULL, NULL, '', '', '', 'SAP-100003');
+    NULL, NULL, NULL, NULL, NULL, NULL, 'SAP-100003');
 
 INSERT INTO t_objekt (liegid, objid, bez, strasse, hausnr, denkmalgeschuetzt, sicherheitsbeauftragter, errichtungsjahr,
     nutz, eigentuemer, eigentumtext, verwaltung, verwaltungtext, instandhaltung, instandhaltungtext,
@@ -88,8 +87,8 @@ INSERT INTO t_lieg_zuw_grst (liegid, kgnr, eznr, gstnr, inverkauf) VALUES
 ('100001', '45001', '150', '120/1', 0),
 ('100001', '45001', '150', '120/2', 0),
 ('100001', '45002', '37', '88', 0),
-('100002', '45003', '900', '501', 0),
-('100002', '45003', '901', '502', 1);
+('100002', '45003', '1900', '1501', 0),
+('100002', '45003', '900', '501', 1);
 
 INSERT INTO ldb_tblkg (kgnr, kgbez, bdlnr, beznr, gemnr) VALUES
 ('45001', 'Altstadt', 4, 401, 40101),
@@ -104,15 +103,15 @@ INSERT INTO ldb_tagem (bdlnr, beznr, gemnr, gemname) VALUES
 (4, 401, 40101, 'Musterstadt'),
 (4, 402, 40201, 'Bergheim');
 
--- Usage sections; a NULL area counts as 0. Parcel 45003/901/502 has none.
+-- Usage sections; a NULL area counts as 0. Parcel 45003/900/501 has none.
 INSERT INTO ldb_tblbenuetzabschn (kgnr, eznr, gstnr, flaeche) VALUES
 ('45001', '150', '120/1', 350.5),
 ('45001', '150', '120/1', 120),
 ('45001', '150', '120/2', 200),
 ('45002', '37', '88', 500),
 ('45002', '37', '88', NULL),
-('45003', '900', '501', 800),
-('45003', '900', '501', 250);
+('45003', '1900', '1501', 800),
+('45003', '1900', '1501', 250);
 
 INSERT INTO t_liegenschaft_bezugsgroessen (autoid, bezugsgroesse) VALUES
 (1, 'Nutzfläche'), (2, 'Arbeitsplätze'), (3, 'Besucher pro Jahr');
