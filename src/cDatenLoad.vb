@@ -75,13 +75,9 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    ''' <summary>
-    ''' The parameter m_ds shadows the field of the same name. The load methods use the parameter
-    ''' and never set the field.
-    ''' </summary>
-    Public Sub LoadDatenLiegenschaft(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
+    Public Sub LoadDatenLiegenschaft(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
         Dim dt As DataTable
-        dt = DBLayer.GetDatenLiegenschaft(m_ds, liegid)
+        dt = DBLayer.GetDatenLiegenschaft(ds, liegid)
         TabelleLiegenschaft = dt
     End Sub
 
@@ -94,7 +90,7 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub LoadDatenGrundstueck(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
+    Public Sub LoadDatenGrundstueck(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
         Dim sqlstring As String = ""
         Dim dt As DataTable
         sqlstring += "SELECT " & vbCrLf
@@ -136,7 +132,7 @@ Public Class cDatenLoad
         sqlstring += "WHERE T_LIEG_ZUW_GRST.LIEGID='" & Replace(liegid, "'", "''") & "'" & vbCrLf
         sqlstring += "ORDER BY T_LIEG_ZUW_GRST.KGNR, T_LIEG_ZUW_GRST.GSTNR" & vbCrLf
 
-        dt = m_ds.RunQuery(sqlstring)
+        dt = ds.RunQuery(sqlstring)
         TabelleGrundstueck = dt
     End Sub
 
@@ -150,18 +146,18 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub LoadDatenObjekte(ByVal m_ds As XMLStructure.TORTERIODataSource, liegID As String)
+    Public Sub LoadDatenObjekte(ByVal ds As XMLStructure.TORTERIODataSource, liegID As String)
 
         Dim dt As DataTable = New DataTable
         ' An unset customer setting yields "DRARALIO" here, but "" in LoadDatenBrandschutzplan.
         ' Both fall through to the final Else.
-        Dim clusteringBy As String = PropertyService.[Get](Of String)("RKVView.Costumer", "DRARALIO")
-        If clusteringBy = "SelviVo" Then
-            dt = DBLayer.GetObjekteIDsByLiegIDSelviVo(m_ds, liegID)
-        ElseIf clusteringBy = "VELDATEC" Then
-            dt = DBLayer.GetObjekteIDsByLiegID(m_ds, liegID, "objid")
+        Dim kunde As String = PropertyService.[Get](Of String)("RKVView.Costumer", "DRARALIO")
+        If kunde = "SelviVo" Then
+            dt = DBLayer.GetObjekteIDsByLiegIDSelviVo(ds, liegID)
+        ElseIf kunde = "VELDATEC" Then
+            dt = DBLayer.GetObjekteIDsByLiegID(ds, liegID, "objid")
         Else
-            dt = DBLayer.GetObjekteIDsByLiegID(m_ds, liegID, "bez")
+            dt = DBLayer.GetObjekteIDsByLiegID(ds, liegID, "bez")
         End If
         TabelleObjekte = dt
     End Sub
@@ -176,10 +172,10 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub LoadDatenKatastralgem(ByVal m_ds As XMLStructure.TORTERIODataSource, liegID As String)
+    Public Sub LoadDatenKatastralgem(ByVal ds As XMLStructure.TORTERIODataSource, liegID As String)
 
         Dim dt As DataTable
-        dt = DBLayer.GetGemeindeKatestraleByKGBez(m_ds, liegID)
+        dt = DBLayer.GetGemeindeKatestraleByKGBez(ds, liegID)
         TabelleKatastralgem = dt
 
 
@@ -195,10 +191,10 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub LoadDatenBezugsgroesse(ByVal m_ds As XMLStructure.TORTERIODataSource, liegID As String)
+    Public Sub LoadDatenBezugsgroesse(ByVal ds As XMLStructure.TORTERIODataSource, liegID As String)
 
         Dim dt As DataTable
-        dt = DBLayer.GetBezugsgroessenByLiegID(m_ds, liegID)
+        dt = DBLayer.GetBezugsgroessenByLiegID(ds, liegID)
         TabelleBezug = dt
 
 
@@ -214,21 +210,21 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub LoadDatenBrandschutzplan(ByVal m_ds As XMLStructure.TORTERIODataSource, liegID As String)
-        LoadDatenBrandschutzplan(m_ds, liegID, Nothing)
+    Public Sub LoadDatenBrandschutzplan(ByVal ds As XMLStructure.TORTERIODataSource, liegID As String)
+        LoadDatenBrandschutzplan(ds, liegID, Nothing)
     End Sub
-    Public Sub LoadDatenBrandschutzplan(ByVal m_ds As XMLStructure.TORTERIODataSource, liegID As String, pluginmanager As PlugInLib.PlugInManager)
+    Public Sub LoadDatenBrandschutzplan(ByVal ds As XMLStructure.TORTERIODataSource, liegID As String, pluginmanager As PlugInLib.PlugInManager)
         'Spezialfall für den Brandschutzplan
 
-        Dim sql As String = ""
+        Dim ergebnis As String = ""
 
-        Dim clusteringBy As String = PropertyService.[Get](Of String)("RKVView.Costumer", "")
-        If clusteringBy = "SelviVo" Then
-            sql = DBLayer.GetDatenBrandschutzplanSelviVo(m_ds, liegID)
+        Dim kunde As String = PropertyService.[Get](Of String)("RKVView.Costumer", "")
+        If kunde = "SelviVo" Then
+            ergebnis = DBLayer.GetDatenBrandschutzplanSelviVo(ds, liegID)
             ' The file check runs only for SelviVo, when the database answer is exactly "Nein"
             ' and a plug-in manager was passed. The two-argument overload therefore keeps the
             ' database answer.
-            If sql = "Nein" AndAlso pluginmanager IsNot Nothing Then
+            If ergebnis = "Nein" AndAlso pluginmanager IsNot Nothing Then
                 Dim custompath As String = PropertyService.[Get](Of String)(FOLDER_BRANDSCHUTZPLAENE_CUSTOM, "")
                 Dim ProjektPath = pluginmanager.QueryInformation(liegID, "FMS Baum", "ThemeReportFiles")
                 Dim fullpath As String = ""
@@ -251,7 +247,7 @@ Public Class cDatenLoad
                         ' Only files directly in the folder count; subfolders are not searched.
                         ' Exists is tested first so GetFiles cannot throw for a missing folder.
                         If Directory.Exists(fullpath) AndAlso Directory.GetFiles(fullpath).Length > 0 Then
-                            sql = "Ja"
+                            ergebnis = "Ja"
                         End If
                     End If
 
@@ -260,11 +256,11 @@ Public Class cDatenLoad
         Else
 
 
-            sql = DBLayer.GetDatenBrandschutzplan(m_ds, liegID)
+            ergebnis = DBLayer.GetDatenBrandschutzplan(ds, liegID)
         End If
 
 
-        Brandschutzplan = sql
+        Brandschutzplan = ergebnis
 
 
     End Sub
@@ -303,25 +299,25 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub GetBruttoFlaeche(ByVal m_ds As XMLStructure.TORTERIODataSource, LiegID As String)
+    Public Sub GetBruttoFlaeche(ByVal ds As XMLStructure.TORTERIODataSource, LiegID As String)
         Dim dtdetail As New DataTable
         ' FormatNumber returns a string rounded to two places, which Option Strict Off converts
         ' back to Double in the current culture. For example 1234.567 becomes 1234.57. The detail
         ' table passed in is not kept.
-        Brutto = FormatNumber(FMCommon.GetBruttoFlaeche(m_ds, LiegID, dtdetail), 2)
+        Brutto = FormatNumber(FMCommon.GetBruttoFlaeche(ds, LiegID, dtdetail), 2)
     End Sub
-    Public Sub GetNettoFlaeche(ByVal m_ds As XMLStructure.TORTERIODataSource, LiegID As String)
+    Public Sub GetNettoFlaeche(ByVal ds As XMLStructure.TORTERIODataSource, LiegID As String)
         Dim dtdetail As New DataTable
-        Netto = FormatNumber(FMCommon.GetNettoFlaeche(m_ds, LiegID, dtdetail, True), 2)
+        Netto = FormatNumber(FMCommon.GetNettoFlaeche(ds, LiegID, dtdetail, True), 2)
     End Sub
-    Public Sub GetNettoFlaecheOhneLuftraum(ByVal m_ds As XMLStructure.TORTERIODataSource, LiegID As String)
+    Public Sub GetNettoFlaecheOhneLuftraum(ByVal ds As XMLStructure.TORTERIODataSource, LiegID As String)
         Dim dtdetail As New DataTable
-        NettoOhneLuftraum = FormatNumber(FMCommon.GetNettoFlaeche(m_ds, LiegID, dtdetail, False), 2)
+        NettoOhneLuftraum = FormatNumber(FMCommon.GetNettoFlaeche(ds, LiegID, dtdetail, False), 2)
     End Sub
 
-    Public Sub GetNettoFlaecheOhneFON(ByVal m_ds As XMLStructure.TORTERIODataSource, LiegID As String)
+    Public Sub GetNettoFlaecheOhneNOF(ByVal ds As XMLStructure.TORTERIODataSource, LiegID As String)
         Dim dtdetail As New DataTable
-        NettoOhneNOF = FormatNumber(FMCommon.GetNettoFlaecheOhneNOF(m_ds, LiegID, dtdetail), 2)
+        NettoOhneNOF = FormatNumber(FMCommon.GetNettoFlaecheOhneNOF(ds, LiegID, dtdetail), 2)
     End Sub
     Public Property Beheizt As Double
         Get
@@ -340,13 +336,13 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub GetBeheizt(ByVal m_ds As XMLStructure.TORTERIODataSource, LiegID As String)
+    Public Sub GetBeheizt(ByVal ds As XMLStructure.TORTERIODataSource, LiegID As String)
         ' The same call gives Beheizt with argument 1 and Gekuehlt with argument 2.
-        Beheizt = FormatNumber(FMCommon.GetBeheizteFlaecheByLiegID(m_ds, LiegID, 1), 2)
+        Beheizt = FormatNumber(FMCommon.GetBeheizteFlaecheByLiegID(ds, LiegID, 1), 2)
     End Sub
 
-    Public Sub GetGekuehlt(ByVal m_ds As XMLStructure.TORTERIODataSource, LiegID As String)
-        Gekuehlt = FormatNumber(FMCommon.GetBeheizteFlaecheByLiegID(m_ds, LiegID, 2), 2)
+    Public Sub GetGekuehlt(ByVal ds As XMLStructure.TORTERIODataSource, LiegID As String)
+        Gekuehlt = FormatNumber(FMCommon.GetBeheizteFlaecheByLiegID(ds, LiegID, 2), 2)
     End Sub
 
     Public Property Brandschutz As Boolean
@@ -358,8 +354,8 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub GetBrandschutz(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
-        If DBLayer.GetDatenBrandschutz(m_ds, liegid) = True Then
+    Public Sub GetBrandschutz(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
+        If DBLayer.GetDatenBrandschutz(ds, liegid) = True Then
             Brandschutz = True
         Else
             Brandschutz = False
@@ -433,8 +429,8 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub GetLuftraum(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
-        Luftraum = FormatNumber(FMCommon.GetLuftraumFlaeche(m_ds, liegid), 2)
+    Public Sub GetLuftraum(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
+        Luftraum = FormatNumber(FMCommon.GetLuftraumFlaeche(ds, liegid), 2)
     End Sub
     Public Property Zuweisungen As DataTable
         Get
@@ -571,9 +567,9 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub LoadGrunddatenRenreDex(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
+    Public Sub LoadGrunddatenRenreDex(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
         Dim dt As DataTable
-        dt = DBLayer.GetGrundDatenRenreDex(m_ds, liegid)
+        dt = DBLayer.GetGrundDatenRenreDex(ds, liegid)
         TabelleGrunddatenSparkasse = dt
     End Sub
 
@@ -604,41 +600,41 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub LoadVertragInfoRenreDex(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
+    Public Sub LoadVertragInfoRenreDex(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
 
         'User Controls Vertragsdaten
         Dim dt As DataTable
-        dt = DBLayer.GetMieterInfoRenreDex(m_ds, liegid)
+        dt = DBLayer.GetMieterInfoRenreDex(ds, liegid)
         TabelleMieterInfoSparkasse = dt
 
         'Auslesen des aktuellen Preises aus der letzten Preishistorie
-        AktuellerPreis = DBLayer.GetLetztePreishistorie(m_ds, CInt(liegid))
+        AktuellerPreis = DBLayer.GetLetztePreishistorie(ds, CInt(liegid))
 
         ' A contract is current while LaufzeitBis is later than the database server's clock or has
         ' no end date.
         Dim sql As String = "select * from t_pm_doc where left(rkvid,6) = '" & Replace(liegid, "'", "''") & "'  and (LaufzeitBis > GETDATE() or LaufzeitBis is null)"
-        Dim dtV As DataTable = m_ds.RunQuery(sql)
+        Dim dtV As DataTable = ds.RunQuery(sql)
         ' The list is replaced rather than appended to, so repeated loads do not duplicate
         ' controls. The same applies to SparkasseMietedaten.
         SparkasseVertragsdaten = New List(Of ucVertragsdaten)
         For Each dr As DataRow In dtV.Rows
             ' Each current contract gets its own control. A null autoid makes CInt throw.
-            Dim uc_v As New ucVertragsdaten(m_ds, liegid, CInt(dr("autoid")))
+            Dim uc_v As New ucVertragsdaten(ds, liegid, CInt(dr("autoid")))
             SparkasseVertragsdaten.Add(uc_v)
         Next
     End Sub
 
-    Public Sub LoadMieterInfoRenreDex(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
+    Public Sub LoadMieterInfoRenreDex(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
 
-        AktuellerPreis = DBLayer.GetLetztePreishistorie(m_ds, CInt(liegid))
+        AktuellerPreis = DBLayer.GetLetztePreishistorie(ds, CInt(liegid))
 
         Dim sql As String = ""
         ' Only areas with a null status are loaded, and each distinct areal_id gets one control.
         sql = "select distinct areal_id from t_miet_areal where left(rkv_id,6) = '" & Replace(liegid, "'", "''") & "' and status is null"
-        Dim dtAreal As DataTable = m_ds.RunQuery(sql)
+        Dim dtAreal As DataTable = ds.RunQuery(sql)
         SparkasseMietedaten = New List(Of ucMietedaten)
         For Each dr As DataRow In dtAreal.Rows
-            Dim uc_m As New ucMietedaten(m_ds, CStr(dr("areal_id")))
+            Dim uc_m As New ucMietedaten(ds, CStr(dr("areal_id")))
             SparkasseMietedaten.Add(uc_m)
         Next
     End Sub
@@ -662,9 +658,9 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub LoadGrunddatenVELDATEC(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
+    Public Sub LoadGrunddatenVELDATEC(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
         Dim dt As DataTable
-        dt = DBLayer.GetGrundDatenVELDATEC(m_ds, liegid)
+        dt = DBLayer.GetGrundDatenVELDATEC(ds, liegid)
         TabelleGrunddatenVELDATEC = dt
     End Sub
 
@@ -677,9 +673,9 @@ Public Class cDatenLoad
         End Set
     End Property
 
-    Public Sub LoadMieteVELDATEC(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
+    Public Sub LoadMieteVELDATEC(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
         Dim dt As DataTable
-        dt = DBLayer.GetMieteVELDATEC(m_ds, liegid)
+        dt = DBLayer.GetMieteVELDATEC(ds, liegid)
         TabelleMieteVELDATEC = dt
     End Sub
 
@@ -691,9 +687,9 @@ Public Class cDatenLoad
             m_dtVertragVELDATEC = value
         End Set
     End Property
-    Public Sub LoadVertragVELDATEC(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
+    Public Sub LoadVertragVELDATEC(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
         Dim dt As DataTable
-        dt = DBLayer.GetVertragVELDATEC(m_ds, liegid)
+        dt = DBLayer.GetVertragVELDATEC(ds, liegid)
         TabelleVertragVELDATEC = dt
     End Sub
     Public Property TabelleBezugVELDATEC As DataTable
@@ -704,9 +700,9 @@ Public Class cDatenLoad
             m_dtBezugVELDATEC = value
         End Set
     End Property
-    Public Sub LoadBezugVELDATEC(ByVal m_ds As XMLStructure.TORTERIODataSource, liegid As String)
+    Public Sub LoadBezugVELDATEC(ByVal ds As XMLStructure.TORTERIODataSource, liegid As String)
         Dim dt As DataTable
-        dt = DBLayer.GetBezugVELDATEC(m_ds, liegid)
+        dt = DBLayer.GetBezugVELDATEC(ds, liegid)
         TabelleBezugVELDATEC = dt
     End Sub
 

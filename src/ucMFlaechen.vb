@@ -38,7 +38,7 @@ Public Class ucMFlaechen
     ''' </summary>
     Public Sub LoadDataAsync(ds As TORTERIODataSource, liegid As String, pluginmanager As TORTERIO.PlugInLib.PlugInManager) Implements IAsyncUsercontrol.LoadDataAsync
         tUCLoad.GetNettoFlaeche(ds, liegid)
-        tUCLoad.GetNettoFlaecheOhneFON(ds, liegid)
+        tUCLoad.GetNettoFlaecheOhneNOF(ds, liegid)
         tUCLoad.GetBruttoFlaeche(ds, liegid)
         tUCLoad.GetBeheizt(ds, liegid)
         tUCLoad.GetGekuehlt(ds, liegid)

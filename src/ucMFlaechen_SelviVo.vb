@@ -38,7 +38,7 @@ Public Class ucMFlaechen_SelviVo
 
         tUCLoad.GetNettoFlaeche(ds, liegid)
         tUCLoad.GetNettoFlaecheOhneLuftraum(ds, liegid)
-        tUCLoad.GetNettoFlaecheOhneFON(ds, liegid)
+        tUCLoad.GetNettoFlaecheOhneNOF(ds, liegid)
 
         tUCLoad.GetBruttoFlaeche(ds, liegid)
         tUCLoad.GetBeheizt(ds, liegid)
