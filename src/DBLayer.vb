@@ -315,9 +315,9 @@ Public Class DBLayer
             query = query & vbTab & "liegid,'Brandschutz',case when (select count(liegid) as cntbrand from t_brandschutz where liegid in  ('" & Replace(LiegID, "'", "''") & "') )> 0" & vbNewLine
             query = query & vbTab & "then 'Ja' else 'Nein' end as Unterscheidung" & vbNewLine
             query = query & vbTab & "from t_brandschutz where liegid in  ('" & Replace(LiegID, "'", "''") & "') " & vbNewLine
-            Dim drwAufzug As DataRow = ds.GetFirstRow(query)
-            If drwAufzug IsNot Nothing Then
-                Return drwAufzug("unterscheidung").ToString
+            Dim drwBrandschutz As DataRow = ds.GetFirstRow(query)
+            If drwBrandschutz IsNot Nothing Then
+                Return drwBrandschutz("unterscheidung").ToString
             End If
         Catch ex As Exception
             LogError(GetType(DBLayer), "Fehler beim Laden der Brandschutzpläne", ex)
@@ -578,7 +578,7 @@ Public Class DBLayer
         Return Nothing
     End Function
 
-    Public Shared Function GetGemeindeKatestraleByKGBez(ByVal ds As TORTERIODataSource, ByVal LiegID As String) As DataTable
+    Public Shared Function GetKatastralgemeindenByLiegID(ByVal ds As TORTERIODataSource, ByVal LiegID As String) As DataTable
         Try
             Dim query As String
 
@@ -767,7 +767,7 @@ Public Class DBLayer
                 Dim BetreuungEmails As String = ""
                 Dim BetreuungKlappe As String = ""
                 For Each s As String In arr
-                    If s.ToString <> String.Empty Then
+                    If s <> String.Empty Then
                         Dim dtBets As DataTable = FMPerson.GetPersonByPNR(ds, s)
                         For Each dr As DataRow In dtBets.Rows
                             BetreuungIdents &= dr("ident") & ";"
@@ -783,9 +783,9 @@ Public Class DBLayer
                     End If
                 Next
                 ' TrimEnd removes the trailing separators, so two idents come out as "A;B".
-                drwDatenLine.Item("BetreuungIdent") = BetreuungIdents.ToString.TrimEnd(";")
-                drwDatenLine.Item("BetreuungEmail") = BetreuungEmails.ToString.TrimEnd(";")
-                drwDatenLine.Item("BetreuungKlappe") = BetreuungKlappe.ToString.TrimEnd(";")
+                drwDatenLine.Item("BetreuungIdent") = BetreuungIdents.TrimEnd(";")
+                drwDatenLine.Item("BetreuungEmail") = BetreuungEmails.TrimEnd(";")
+                drwDatenLine.Item("BetreuungKlappe") = BetreuungKlappe.TrimEnd(";")
             End If
 
             Return dtDaten
@@ -812,7 +812,7 @@ Public Class DBLayer
         End Try
         Return Nothing
     End Function
-    Public Shared Function GetLetztePreishistorie(m_ds As TORTERIODataSource, LIEGID As Integer) As String
+    Public Shared Function GetLetztePreishistorie(ds As TORTERIODataSource, LIEGID As Integer) As String
         Try
 
 
@@ -826,7 +826,7 @@ Public Class DBLayer
             query &= " And PreisVon <= GETDATE()" & vbNewLine
             query &= "And (PreisBis > GETDATE() Or PreisBis Is null)" & vbNewLine
             query &= " order by sortbis desc "
-            Dim dtPreis As DataTable = m_ds.RunQuery(query)
+            Dim dtPreis As DataTable = ds.RunQuery(query)
 
             ' The return type is String, so 0 comes back as "0". Failures show a modal message
             ' box instead of being logged, and the function returns Nothing.

@@ -175,7 +175,7 @@ Public Class cDatenLoad
     Public Sub LoadDatenKatastralgem(ByVal ds As XMLStructure.TORTERIODataSource, liegID As String)
 
         Dim dt As DataTable
-        dt = DBLayer.GetGemeindeKatestraleByKGBez(ds, liegID)
+        dt = DBLayer.GetKatastralgemeindenByLiegID(ds, liegID)
         TabelleKatastralgem = dt
 
 

@@ -166,7 +166,7 @@ Public Class ucGrunddaten_RenreDex
     Private Sub LoadGrundstuecke(ByVal dtGrundstuecke As DataTable)
     End Sub
     '______________________________________________________________
-    Private Sub LoadGemeindeKatestralDaten(ByVal dt As DataTable)
+    Private Sub LoadGemeindeKatastralDaten(ByVal dt As DataTable)
     End Sub
     '_______________________________________________________________________________________________________
     Private Sub ShowDaten(ByVal dt As Object)

@@ -126,7 +126,7 @@ Public Class ucGrunddaten_VELDATEC
 
     End Sub
 
-    Private Sub LoadGemeindeKatestralDaten(dt As DataTable)
+    Private Sub LoadGemeindeKatastralDaten(dt As DataTable)
         Try
 
             If dt.Rows.Count Then
@@ -203,7 +203,7 @@ Public Class ucGrunddaten_VELDATEC
         LoadGrundstuecke(tUC.TabelleGrundstueck)
 
         LoadObjekte(tUC.TabelleObjekte)
-        LoadGemeindeKatestralDaten(tUC.TabelleKatastralgem)
+        LoadGemeindeKatastralDaten(tUC.TabelleKatastralgem)
 
     End Sub
 

@@ -142,7 +142,7 @@ Public Class ucMGrunddaten_SelviVo
 
     End Sub
 
-    Private Sub LoadGemeindeKatestralDaten(ByVal dt As DataTable)
+    Private Sub LoadGemeindeKatastralDaten(ByVal dt As DataTable)
 
     End Sub
 
@@ -182,7 +182,7 @@ Public Class ucMGrunddaten_SelviVo
         LoadDatenLiegenschaft(tUC.TabelleLiegenschaft)
         LoadGrundstuecke(tUC.TabelleGrundstueck)
         LoadObjekte(tUC.TabelleObjekte)
-        LoadGemeindeKatestralDaten(tUC.TabelleKatastralgem)
+        LoadGemeindeKatastralDaten(tUC.TabelleKatastralgem)
 
     End Sub
 
