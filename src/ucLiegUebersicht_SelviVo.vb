@@ -80,14 +80,14 @@ Public Class ucLiegUebersicht_SelviVo
             m_ucGrunddaten = ucGRD
             ' These row indexes are the TableLayoutPanel1 rows LoadUsercontrolsLeer fills for this
             ' customer: 2 Grunddaten, 3 Zustaendigkeiten, 4 the grey separator, 5 Flaechen, 6
-            ' Zuweisungen, 7 Flaechen2, 8 Bezugsgroessen. VB converts the string values to Single.
-            Me.TableLayoutPanel1.RowStyles(2).Height = "360"
-            Me.TableLayoutPanel1.RowStyles(3).Height = "580"
-            Me.TableLayoutPanel1.RowStyles(4).Height = "10"
-            Me.TableLayoutPanel1.RowStyles(5).Height = "116"
-            Me.TableLayoutPanel1.RowStyles(6).Height = "160"
-            Me.TableLayoutPanel1.RowStyles(7).Height = "80"
-            Me.TableLayoutPanel1.RowStyles(8).Height = "135"
+            ' Zuweisungen, 7 Flaechen2, 8 Bezugsgroessen.
+            Me.TableLayoutPanel1.RowStyles(2).Height = 360
+            Me.TableLayoutPanel1.RowStyles(3).Height = 580
+            Me.TableLayoutPanel1.RowStyles(4).Height = 10
+            Me.TableLayoutPanel1.RowStyles(5).Height = 116
+            Me.TableLayoutPanel1.RowStyles(6).Height = 160
+            Me.TableLayoutPanel1.RowStyles(7).Height = 80
+            Me.TableLayoutPanel1.RowStyles(8).Height = 135
             Me.PictureBox1.Image = My.Resources.logoStadtMeldatia
         Else
             Dim ucGRD As New ucMGrunddaten
@@ -109,9 +109,9 @@ Public Class ucLiegUebersicht_SelviVo
         ucZuweisung_.Dock = DockStyle.Fill
         m_list.Add(ucZuweisung_)
 
-        Dim ucBzog_ As New ucBezugsgroessen_SelviVo
-        ucBzog_.Dock = DockStyle.Fill
-        m_list.Add(ucBzog_)
+        Dim ucBezug_ As New ucBezugsgroessen_SelviVo
+        ucBezug_.Dock = DockStyle.Fill
+        m_list.Add(ucBezug_)
 
         Dim ucZust_ As New ucZustaendigkeiten_SelviVo
         ucZust_.Dock = DockStyle.Fill
@@ -229,7 +229,7 @@ Public Class ucLiegUebersicht_SelviVo
     ''' each control. Exceptions are logged and not rethrown, so RunWorkerCompleted never sees an
     ''' Error. ReportProgress needs WorkerReportsProgress, which the designer sets.
     ''' </summary>
-    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWLoadAsync.DoWork
+    Private Sub BWLoadAsync_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWLoadAsync.DoWork
         Try
             LoadDatenUmbau()
             For Each controll As IAsyncUsercontrol In m_list
@@ -319,8 +319,7 @@ Public Class ucLiegUebersicht_SelviVo
                 Next
             ElseIf TypeOf e.UserState Is List(Of PictureBox) Then
                 Me.TableLayoutPanel1.RowStyles(0).Height = CSng(m_zeilenhoehe)
-                Dim lstPb As New List(Of PictureBox)
-                lstPb = CType(e.UserState, List(Of PictureBox))
+                Dim lstPb As List(Of PictureBox) = CType(e.UserState, List(Of PictureBox))
                 FLBilder.Controls.Clear()
                 For Each PB As PictureBox In lstPb
                     FLBilder.Controls.Add(PB)
@@ -343,7 +342,7 @@ Public Class ucLiegUebersicht_SelviVo
         End If
     End Sub
 
-    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWLoadAsync.RunWorkerCompleted
+    Private Sub BWLoadAsync_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWLoadAsync.RunWorkerCompleted
 
     End Sub
 
@@ -354,8 +353,8 @@ Public Class ucLiegUebersicht_SelviVo
     Private Sub LoadDatenUmbau()
         Try
             Dim datenumbau As New cDatenLoad
-            Dim umabu As Boolean = DBLayer.GetObjektUmbau(m_datasource, m_LiegID)
-            If umabu Then
+            Dim umbau As Boolean = DBLayer.GetObjektUmbau(m_datasource, m_LiegID)
+            If umbau Then
                 datenumbau.isVisible = True
                 datenumbau.DatenumbauText = "!! Achtung !! - Liegenschaft derzeit in Umbau. Die Bestandsplanaktualisierung wurde noch nicht durchgeführt."
             Else
@@ -395,11 +394,10 @@ Public Class ucLiegUebersicht_SelviVo
                 For Each row As DataRow In dt.Rows
                     Dim doc As Document = DocumentHelper.LoadDocument(CInt(row("id")), m_datasource)
                     If doc.Data IsNot Nothing Then
-                        Dim TmpFile As String = TORTERIO.Utilites.Info.TempFolder
-                        TmpFile = System.IO.Path.Combine(TmpFile, Guid.NewGuid.ToString & System.IO.Path.GetExtension(doc.DestFile))
-                        doc.Save(TmpFile)
+                        Dim filepath As String = TORTERIO.Utilites.Info.TempFolder
+                        filepath = System.IO.Path.Combine(filepath, Guid.NewGuid.ToString & System.IO.Path.GetExtension(doc.DestFile))
+                        doc.Save(filepath)
                         Dim pic As New PictureBox
-                        Dim filepath As String = TmpFile
                         If System.IO.File.Exists(filepath) Then
                             ' Thumbnails are 50 pixels high, and the box is 10 pixels larger than
                             ' the image in each direction.
@@ -426,7 +424,7 @@ Public Class ucLiegUebersicht_SelviVo
                         End If
                     Else
                         Dim pic As New PictureBox
-                        Dim filepath As String = System.IO.Path.Combine(CType(row("path").ToString, String), row("name").ToString & "." & row("ext"))
+                        Dim filepath As String = System.IO.Path.Combine(row("path").ToString, row("name").ToString & "." & row("ext"))
                         If System.IO.File.Exists(filepath) Then
                             pic.Image = PicResizeByHeight(filepath, 50)
                             pic.Height = pic.Image.Height + 10
@@ -491,8 +489,7 @@ Public Class ucLiegUebersicht_SelviVo
     End Function
     Private Sub LoadGrossesBild(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            Dim pic As New PictureBox
-            pic = CType(sender, PictureBox)
+            Dim pic As PictureBox = CType(sender, PictureBox)
             picBosGrossesBild.Image = pic.Tag(0)
             lbBilderText.Text = pic.Tag(1)
             picBosGrossesBild.Tag = pic.Tag(2)
@@ -506,8 +503,7 @@ Public Class ucLiegUebersicht_SelviVo
     ''' </summary>
     Private Sub DrawText(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            Dim pic As New PictureBox
-            pic = CType(sender, PictureBox)
+            Dim pic As PictureBox = CType(sender, PictureBox)
             lbBilderText.Text = pic.Tag(1)
         Catch ex As Exception
             LogHandler.ShowError(GetType(ucLiegUebersicht), " " & vbNewLine & ex.Message, ex)
@@ -657,14 +653,14 @@ Public Class ucLiegUebersicht_SelviVo
     End Sub
 
 #Region "MenuEvents"
-    Private Sub lblDokumente_LinkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddVorlage.Click
+    Private Sub cmdAddVorlage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddVorlage.Click
         Try
             ' Writing is allowed if either the property-dependent policy or the general policy
             ' grants it.
             Dim docSec As DRARALIOSecurityPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, m_LiegID)
             Dim secPolicyFCl As DRARALIOSecurityPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicy(ProvidedName)
 
-            Dim d As New TORTERIO.BLL.DRARALIO.FDoc(m_datasource, m_pluginmanager, 1755, 10, m_LiegID, docSec.AllowWrite Or secPolicyFCl.AllowWrite)
+            Dim d As New TORTERIO.BLL.DRARALIO.FDoc(m_datasource, m_pluginmanager, DBLayer.DOC_CAT, DBLayer.DOC_WID_ITEM, m_LiegID, docSec.AllowWrite Or secPolicyFCl.AllowWrite)
             ' Server paths, timeout and the use flag come from PropertyService, with the defaults
             ' shown.
             d.DocServerPath = TORTERIO.PropertyService.Get(Of String)("RKVView.Documents.DocServerPath", "L:\RKVView_Dokumente")
@@ -680,7 +676,7 @@ Public Class ucLiegUebersicht_SelviVo
         End Try
 
     End Sub
-    Private Sub cmdGrafik_LinkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGrafik.Click, cmdgrafik2.Click
+    Private Sub cmdGrafik_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGrafik.Click, cmdgrafik2.Click
         GrafikAnzeigen()
     End Sub
 
@@ -732,7 +728,6 @@ Public Class ucLiegUebersicht_SelviVo
                     e.UpdatedData.Columns.Add("logo1", GetType(String))
 
                     Dim dt As DataTable = e.UpdatedData
-                    Dim dtb_Dienststelle As New DataTable
                     Dim strIdentBetr As String = ""
                     Dim strIdentBrand As String = ""
 
@@ -761,7 +756,7 @@ Public Class ucLiegUebersicht_SelviVo
                     Next
 
                     ' Ändere die PNRs zu namen in der Tabelle
-                    Dim arrPNR = strIdentBetr.ToString.Split(CType(";", Char))
+                    Dim arrPNR = strIdentBetr.Split(";"c)
                     Dim strIdenBtrPNR As String = ""
                     ' The collected values are expected to end with ";". "111;222;" splits into
                     ' "111", "222" and "", and the loop stops before the last, empty piece.
@@ -769,7 +764,7 @@ Public Class ucLiegUebersicht_SelviVo
                         strIdenBtrPNR = strIdenBtrPNR & TORTERIO.BLL.FMCommon.GetIdentFromPNR(m_datasource, arrPNR(i)) & ","
                     Next
                     ' Ändere die PNRs zu namen in der Tabelle
-                    Dim arrBrandPNR = strIdentBrand.ToString.Split(CType(";", Char))
+                    Dim arrBrandPNR = strIdentBrand.Split(";"c)
                     Dim strIdenBrandPNR As String = ""
                     For i As Integer = 0 To arrBrandPNR.Length - 2
                         strIdenBrandPNR = strIdenBrandPNR & TORTERIO.BLL.FMCommon.GetIdentFromPNR(m_datasource, arrBrandPNR(i)) & ","
@@ -783,7 +778,7 @@ Public Class ucLiegUebersicht_SelviVo
                     Dim dt As DataTable = e.UpdatedData
                     For Each row As DataRow In dt.Rows
                         Dim strDoc As String = "select doc.* from ixdoc  doc" & ControlChars.CrLf
-                        strDoc = strDoc & "inner join t_doc_ext ext" & " on ext.DocID = doc.id" + " where rkvid='" & row("liegid").ToString.Replace("'", "''") & "' and ID in (select DocID from T_DOC_EXT where CategoryID=" & 1755 & ")" & ControlChars.CrLf
+                        strDoc = strDoc & "inner join t_doc_ext ext" & " on ext.DocID = doc.id" + " where rkvid='" & row("liegid").ToString.Replace("'", "''") & "' and ID in (select DocID from T_DOC_EXT where CategoryID=" & DBLayer.DOC_CAT & ")" & ControlChars.CrLf
                         strDoc = strDoc + "order by ext.az"
 
                         Dim dtdoc As DataTable = m_datasource.RunQuery(strDoc)
@@ -794,11 +789,9 @@ Public Class ucLiegUebersicht_SelviVo
                                 Dim TmpFile As String = TORTERIO.Utilites.Info.TempFolder
                                 TmpFile = System.IO.Path.Combine(TmpFile, Guid.NewGuid.ToString & System.IO.Path.GetExtension(doc.DestFile))
                                 doc.Save(TmpFile)
-                                Dim fpath As String = "file:///" + TmpFile
-                                row("logo0") = fpath
+                                row("logo0") = "file:///" + TmpFile
                             Else
-                                Dim filepath As String = "file:///" & dtdoc.Rows(0).Item("path") & "\" & dtdoc.Rows(0).Item("label") & "." & dtdoc.Rows(0).Item("ext")
-                                row("logo0") = filepath
+                                row("logo0") = "file:///" & dtdoc.Rows(0).Item("path") & "\" & dtdoc.Rows(0).Item("label") & "." & dtdoc.Rows(0).Item("ext")
                             End If
                         End If
 
@@ -812,13 +805,12 @@ Public Class ucLiegUebersicht_SelviVo
                     Dim dt As DataTable = e.UpdatedData
                     If dt.Rows.Count > 0 Then
                         Dim dtB As DataTable = dt.Clone
-                        Dim row As DataRow = dt.NewRow
                         Dim sum As Double = 0.0
                         Dim strEZ As String = ""
                         Dim strGST As String = ""
                         ' The first row is edited in place and then copied into the empty clone,
                         ' which replaces the dataset.
-                        row = dt.Rows(0)
+                        Dim row As DataRow = dt.Rows(0)
                         For Each r As DataRow In dt.Rows
                             If Not ("; " & strGST).Contains("; " & r("GSTNR") & ";") Then strGST = strGST & r("GSTNR") & "; "
                             If Not ("; " & strEZ).Contains("; " & r("EZNR") & ";") Then strEZ = strEZ & r("EZNR") & "; "
@@ -929,15 +921,15 @@ Public Class ucLiegUebersicht_SelviVo
 
 
                             If strBSW <> String.Empty Then
-                                Dim arrBSWIdent As String() = strBSW.ToString.Split("-"c)
+                                Dim arrBSWIdent As String() = strBSW.Split("-"c)
                                 If arrBSWIdent.Length > 2 Then
                                     strIdentVirt = strIdentVirt & arrBSWIdent(0) & ","
                                     strIdent = strIdent & arrBSWIdent(2) & ","
                                 End If
                             End If
                         Next
-                        row("splitIdentVirtuelle") = CType(strIdentVirt.ToString, String).TrimEnd(","c)
-                        row("splitIdent") = CType(strIdent.ToString, String).TrimEnd(","c)
+                        row("splitIdentVirtuelle") = strIdentVirt.TrimEnd(","c)
+                        row("splitIdent") = strIdent.TrimEnd(","c)
                     Next
                     e.UpdatedData = dbt
                 End If
@@ -951,7 +943,6 @@ Public Class ucLiegUebersicht_SelviVo
                     Dim bmpsource As System.Drawing.Bitmap = TORTERIO.BLL.Documents.DocumentHelper.GetImageFromDatabaseDocument(m_datasource, CInt(row("docid")), "Bitmap")
                     ' Each picture is scaled to 450 pixels wide with the ratio kept and stored
                     ' back as JPEG bytes; 1800 x 1200 becomes 450 x 300.
-                    Dim asp As Double = bmpsource.Size.Width / bmpsource.Size.Height
                     Dim pro As Double = 450 / bmpsource.Size.Width
                     Dim bmpnew As New System.Drawing.Bitmap(bmpsource, New Size(450, bmpsource.Size.Height * pro))
                     bmpsource.Dispose()
@@ -1017,7 +1008,7 @@ Public Class ucLiegUebersicht_SelviVo
                 dt.Columns.Add("logo0")
                 For Each row As DataRow In dt.Rows
                     Dim strDoc As String = "select doc.* from ixdoc  doc" & ControlChars.CrLf
-                    strDoc = strDoc & "inner join t_doc_ext ext" & " on ext.DocID = doc.id" + " where rkvid='" & row("liegid").ToString.Replace("'", "''") & "' and ID in (select DocID from T_DOC_EXT where CategoryID=" & 1755 & ")" & ControlChars.CrLf
+                    strDoc = strDoc & "inner join t_doc_ext ext" & " on ext.DocID = doc.id" + " where rkvid='" & row("liegid").ToString.Replace("'", "''") & "' and ID in (select DocID from T_DOC_EXT where CategoryID=" & DBLayer.DOC_CAT & ")" & ControlChars.CrLf
                     strDoc = strDoc + "order by ext.az"
 
                     Dim dtdoc As DataTable = m_datasource.RunQuery(strDoc)
@@ -1028,11 +1019,9 @@ Public Class ucLiegUebersicht_SelviVo
                             Dim TmpFile As String = TORTERIO.Utilites.Info.TempFolder
                             TmpFile = System.IO.Path.Combine(TmpFile, Guid.NewGuid.ToString & System.IO.Path.GetExtension(doc.DestFile))
                             doc.Save(TmpFile)
-                            Dim fpath As String = "file:///" + TmpFile
-                            row("logo0") = fpath
+                            row("logo0") = "file:///" + TmpFile
                         Else
-                            Dim filepath As String = "file:///" & dtdoc.Rows(0).Item("path") & "\" & dtdoc.Rows(0).Item("label") & "." & dtdoc.Rows(0).Item("ext")
-                            row("logo0") = filepath
+                            row("logo0") = "file:///" & dtdoc.Rows(0).Item("path") & "\" & dtdoc.Rows(0).Item("label") & "." & dtdoc.Rows(0).Item("ext")
                         End If
                     End If
                 Next
@@ -1161,7 +1150,7 @@ Public Class ucLiegUebersicht_SelviVo
     ''' Handles DoubleClick. Process.Start opens the path stored in the Tag with its associated
     ''' program; before any picture is loaded the Tag is Nothing and the error is shown.
     ''' </summary>
-    Private Sub picBosGrossesBild_Click(sender As Object, e As EventArgs) Handles picBosGrossesBild.DoubleClick
+    Private Sub picBosGrossesBild_DoubleClick(sender As Object, e As EventArgs) Handles picBosGrossesBild.DoubleClick
         Try
             Process.Start(picBosGrossesBild.Tag)
         Catch ex As Exception
@@ -1175,19 +1164,19 @@ Public Class ucLiegUebersicht_SelviVo
         Try
             Dim ids() As String = {"000000-000-000"}
             Dim ReportPath As String = TORTERIO.PlugInLib.PlugInManager.ReportsPath
-            Dim filter_dep_me_in_direct_report = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEG", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
-            AddHandler filter_dep_me_in_direct_report.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
-            filter_dep_me_in_direct_report.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
+            Dim reportWindow = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEG", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
+            AddHandler reportWindow.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
+            reportWindow.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
             ' The property goes through @ids as a single-quoted literal. SelectReportEnabled False
             ' keeps the user on the named report, and the handler lets UpdateReportDataset change
             ' the data.
-            filter_dep_me_in_direct_report.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
+            reportWindow.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
             ' The name contains "Liegenschaftsdatenblatt", which selects the dataset changes in
             ' UpdateReportDataset.
-            filter_dep_me_in_direct_report.SelectedReport = "Liegenschaftsdatenblatt_SelviVo"
-            filter_dep_me_in_direct_report.SelectReportEnabled = False
-            filter_dep_me_in_direct_report.Show()
-            filter_dep_me_in_direct_report.RunReport()
+            reportWindow.SelectedReport = "Liegenschaftsdatenblatt_SelviVo"
+            reportWindow.SelectReportEnabled = False
+            reportWindow.Show()
+            reportWindow.RunReport()
         Catch ex As Exception
             LogHandler.ShowError(GetType(ucLiegUebersicht), "Fehler beim Bericht " & ex.Message, ex)
         End Try
@@ -1197,15 +1186,15 @@ Public Class ucLiegUebersicht_SelviVo
         Try
             Dim ids() As String = {"000000-000-000"}
             Dim ReportPath As String = TORTERIO.PlugInLib.PlugInManager.ReportsPath
-            Dim filter_dep_me_in_direct_report = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGUeber", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
-            AddHandler filter_dep_me_in_direct_report.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
-            filter_dep_me_in_direct_report.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
-            filter_dep_me_in_direct_report.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
+            Dim reportWindow = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGUeber", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
+            AddHandler reportWindow.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
+            reportWindow.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
+            reportWindow.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
             ' Matched in UpdateReportDataset case-insensitively as "bilderauflistung".
-            filter_dep_me_in_direct_report.SelectedReport = "Bilderauflistung"
-            filter_dep_me_in_direct_report.SelectReportEnabled = False
-            filter_dep_me_in_direct_report.Show()
-            filter_dep_me_in_direct_report.RunReport()
+            reportWindow.SelectedReport = "Bilderauflistung"
+            reportWindow.SelectReportEnabled = False
+            reportWindow.Show()
+            reportWindow.RunReport()
         Catch ex As Exception
             LogHandler.ShowError(GetType(ucLiegUebersicht), "Fehler beim Bericht " & ex.Message, ex)
         End Try
@@ -1225,17 +1214,17 @@ Public Class ucLiegUebersicht_SelviVo
         Try
             Dim ids() As String = {"000000-000-000"}
             Dim ReportPath As String = TORTERIO.PlugInLib.PlugInManager.ReportsPath
-            Dim filter_dep_me_in_direct_report = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGUeber", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
-            AddHandler filter_dep_me_in_direct_report.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
-            filter_dep_me_in_direct_report.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
-            filter_dep_me_in_direct_report.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
-            filter_dep_me_in_direct_report.SQLParameters.Add("@TempPfad", TORTERIO.PlugInLib.PlugInManager.AppDataPath)
+            Dim reportWindow = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGUeber", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
+            AddHandler reportWindow.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
+            reportWindow.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
+            reportWindow.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
+            reportWindow.SQLParameters.Add("@TempPfad", TORTERIO.PlugInLib.PlugInManager.AppDataPath)
             ' Matched in UpdateReportDataset case-insensitively as
             ' "liegenschaftsübersicht_selvivo".
-            filter_dep_me_in_direct_report.SelectedReport = "Liegenschaftsübersicht_SelviVo"
-            filter_dep_me_in_direct_report.SelectReportEnabled = False
-            filter_dep_me_in_direct_report.Show()
-            filter_dep_me_in_direct_report.RunReport()
+            reportWindow.SelectedReport = "Liegenschaftsübersicht_SelviVo"
+            reportWindow.SelectReportEnabled = False
+            reportWindow.Show()
+            reportWindow.RunReport()
         Catch ex As Exception
             LogHandler.ShowError(GetType(ucLiegUebersicht), "Fehler beim Bericht " & ex.Message, ex)
         End Try
@@ -1245,15 +1234,15 @@ Public Class ucLiegUebersicht_SelviVo
         Try
             Dim ids() As String = {"000000-000-000"}
             Dim ReportPath As String = TORTERIO.PlugInLib.PlugInManager.ReportsPath
-            Dim filter_dep_me_in_direct_report = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGUeberDirekt", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
-            AddHandler filter_dep_me_in_direct_report.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
-            filter_dep_me_in_direct_report.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
-            filter_dep_me_in_direct_report.SQLParameters.Add("@TempPfad", TORTERIO.PlugInLib.PlugInManager.AppDataPath)
-            filter_dep_me_in_direct_report.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
-            filter_dep_me_in_direct_report.SelectedReport = "Flächenbericht_SelviVo"
-            filter_dep_me_in_direct_report.SelectReportEnabled = False
-            filter_dep_me_in_direct_report.Show()
-            filter_dep_me_in_direct_report.RunReport()
+            Dim reportWindow = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGUeberDirekt", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
+            AddHandler reportWindow.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
+            reportWindow.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
+            reportWindow.SQLParameters.Add("@TempPfad", TORTERIO.PlugInLib.PlugInManager.AppDataPath)
+            reportWindow.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
+            reportWindow.SelectedReport = "Flächenbericht_SelviVo"
+            reportWindow.SelectReportEnabled = False
+            reportWindow.Show()
+            reportWindow.RunReport()
 
         Catch ex As Exception
             LogHandler.ShowError(GetType(ucLiegUebersicht), "Fehler beim Report " & vbNewLine & ex.Message, ex)
@@ -1264,15 +1253,15 @@ Public Class ucLiegUebersicht_SelviVo
         Try
             Dim ids() As String = {"000000-000-000"}
             Dim ReportPath As String = TORTERIO.PlugInLib.PlugInManager.ReportsPath
-            Dim filter_dep_me_in_direct_report = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGUeberDirekt", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
-            AddHandler filter_dep_me_in_direct_report.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
-            filter_dep_me_in_direct_report.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
-            filter_dep_me_in_direct_report.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
+            Dim reportWindow = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGUeberDirekt", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
+            AddHandler reportWindow.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
+            reportWindow.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
+            reportWindow.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
             ' Matched in UpdateReportDataset case-insensitively as "brandschutzbegehung".
-            filter_dep_me_in_direct_report.SelectedReport = "Brandschutzbegehung"
-            filter_dep_me_in_direct_report.SelectReportEnabled = False
-            filter_dep_me_in_direct_report.Show()
-            filter_dep_me_in_direct_report.RunReport()
+            reportWindow.SelectedReport = "Brandschutzbegehung"
+            reportWindow.SelectReportEnabled = False
+            reportWindow.Show()
+            reportWindow.RunReport()
 
         Catch ex As Exception
             LogHandler.ShowError(GetType(ucLiegUebersicht), "Fehler beim Report " & vbNewLine & ex.Message, ex)
@@ -1283,15 +1272,15 @@ Public Class ucLiegUebersicht_SelviVo
         Try
             Dim ids() As String = {"000000-000-000"}
             Dim ReportPath As String = TORTERIO.PlugInLib.PlugInManager.ReportsPath
-            Dim filter_dep_me_in_direct_report = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGDirekt", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
-            AddHandler filter_dep_me_in_direct_report.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
-            filter_dep_me_in_direct_report.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
-            filter_dep_me_in_direct_report.SQLParameters.Add("@TempPfad", TORTERIO.PlugInLib.PlugInManager.AppDataPath)
-            filter_dep_me_in_direct_report.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
-            filter_dep_me_in_direct_report.SelectedReport = "LiegenschaftsberichtSelviVo"
-            filter_dep_me_in_direct_report.SelectReportEnabled = False
-            filter_dep_me_in_direct_report.Show()
-            filter_dep_me_in_direct_report.RunReport()
+            Dim reportWindow = New TORTERIO.BLL.DRARALIO.FReports(ReportPath, "LIEGDirekt", ids, m_datasource.Connection, "", DRARALIOSecurityProvider.CurrentUser.Name, TORTERIO.BLL.DRARALIO.ReportWindowStyle.Direct, TORTERIO.BLL.DRARALIO.EnumReportAusgabe.NONE)
+            AddHandler reportWindow.UpdateReportDataSetEvent, AddressOf UpdateReportDataset
+            reportWindow.Filter = TORTERIO.BLL.DRARALIO.FReports.FilterScope.WithDependent
+            reportWindow.SQLParameters.Add("@TempPfad", TORTERIO.PlugInLib.PlugInManager.AppDataPath)
+            reportWindow.SQLParameters.Add("@ids", "'" & m_LiegID & "'")
+            reportWindow.SelectedReport = "LiegenschaftsberichtSelviVo"
+            reportWindow.SelectReportEnabled = False
+            reportWindow.Show()
+            reportWindow.RunReport()
 
         Catch ex As Exception
             LogHandler.ShowError(GetType(ucLiegUebersicht), "Fehler beim Report " & vbNewLine & ex.Message, ex)
