@@ -74,15 +74,14 @@ Public Class ucGrunddaten_VELDATEC
     Private Sub LoadGrundstuecke(dtGrundstuecke As DataTable)
 
         Try
-            Dim dt As DataTable = dtGrundstuecke
-            Dim decFlaeche As Double
+            Dim dblFlaeche As Double
 
             tbGrundbuch.Text = ""
             tbGrundstuecke.Text = ""
 
             ' If a row throws, the loop stops and the catch logs it and keeps the plots listed so
             ' far, while the area box stays empty.
-            For Each r As DataRow In dt.Rows
+            For Each r As DataRow In dtGrundstuecke.Rows
 
                 If tbGrundstuecke.Text.Contains(("GSTNR:" & r.Item("GSTNR") & ",")) = False Then
 
@@ -92,14 +91,14 @@ Public Class ucGrunddaten_VELDATEC
 
                 ' Area is summed for every row, including rows whose plot number was suppressed as
                 ' a duplicate above.
-                decFlaeche += r.Item("SumFLAECHE")
+                dblFlaeche += r.Item("SumFLAECHE")
 
             Next
 
             ' N0 rounds to whole square metres with the current culture's group separator, e.g.
             ' 1234.6 gives "1,235 m²" in English or "1.235 m²" in German; an empty table gives "0
             ' m²".
-            tbGrundbuch.Text = Format(decFlaeche, "N0") & " m²"
+            tbGrundbuch.Text = Format(dblFlaeche, "N0") & " m²"
 
         Catch ex As Exception
             LogHandler.LogError(GetType(ucGrunddaten_VELDATEC), "Fehler beim Laden der Grundstücke", ex)

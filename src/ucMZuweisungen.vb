@@ -104,7 +104,7 @@ Public Class ucMZuweisungen
 
 
             ' Only the lift row checks for empty text first, because CDbl("") throws.
-            If tbAufzugZug.Text.ToString.Length = 0 OrElse CDbl(tbAufzug.Text) = 0 OrElse CDbl(tbAufzugZug.Text) = 0 Then
+            If tbAufzugZug.Text.Length = 0 OrElse CDbl(tbAufzug.Text) = 0 OrElse CDbl(tbAufzugZug.Text) = 0 Then
                 tbAufzugZugPro.Text = 0
             Else
                 tbAufzugZugPro.Text = FormatNumber(CDbl(tbAufzugZug.Text) / CDbl(tbAufzug.Text) * 100, 2)

@@ -95,7 +95,7 @@ Public Class ucMiete_VELDATEC
         End Try
     End Sub
 
-    Private Sub LoadDatenBezugRNOE(dt As DataTable)
+    Private Sub LoadDatenBezugVELDATEC(dt As DataTable)
         Try
             dgBezugEnergie.DataSource = dt
         Catch ex As Exception
@@ -131,6 +131,6 @@ Public Class ucMiete_VELDATEC
     Public Sub PresentData() Implements IAsyncUsercontrol.PresentData
         LoadDatenMiete(tUC.TabelleMieteVELDATEC)
         LoadDatenVertragVELDATEC(tUC.TabelleVertragVELDATEC)
-        LoadDatenBezugRNOE(tUC.TabelleBezugVELDATEC)
+        LoadDatenBezugVELDATEC(tUC.TabelleBezugVELDATEC)
     End Sub
 End Class

@@ -62,7 +62,7 @@ Public Class ucZustaendigkeiten_SelviVo
                 If p.ColumnName.ToLower <> "rkvid" AndAlso p.ColumnName.ToLower <> "beschreibung" AndAlso p.ColumnName.ToLower <> "pnr" Then
                     Dim c As New ColumnHeader
                     ' For example, a column named "GE-Wartung" gets the header "Wartung".
-                    c.Text = p.ColumnName.ToString.Replace("GE-", "")
+                    c.Text = p.ColumnName.Replace("GE-", "")
                     c.Width = 120
                     lvZusaetzlichePerson.Columns.Add(c)
                 End If
@@ -76,7 +76,7 @@ Public Class ucZustaendigkeiten_SelviVo
                     ' filtered out.
                     If p.ColumnName.ToLower <> "rkvid" AndAlso p.ColumnName.ToLower <> "beschreibung" AndAlso p.ColumnName.ToLower <> "pnr" AndAlso p.ColumnName.ToLower <> "bt" Then
                         If IsDBNull(r(p.ColumnName)) = False Then
-                            li.SubItems.Add(r(p.ColumnName.ToString))
+                            li.SubItems.Add(r(p.ColumnName))
                         Else
                             li.SubItems.Add("")
                         End If
@@ -95,7 +95,7 @@ Public Class ucZustaendigkeiten_SelviVo
         dgMieter.DataSource = dt
 
         If dt.Rows.Count = 0 Then
-            TableLayoutPanel3.RowStyles.Item(7).Height = "18"
+            TableLayoutPanel3.RowStyles.Item(7).Height = 18
         Else
             ' Reserves one 22-pixel row per record plus one for the header. For example, 3
             ' contracts give (3 + 1) * 22 = 88 pixels.
