@@ -2,9 +2,10 @@ Imports System.Reflection
 Imports GarlaRen
 Imports DRARALIOSecure
 
-' The first-commit panels of jobs 3, 4, 5, 7 and 9 on the sample data (stubs/db/sample.sql), each
-' loaded with its own LoadDataAsync + PresentData and read through the controls it shows.
-Public Class PanelJobTests
+' The master-data, area, assignment, plan, responsibility and rent panels on the sample data
+' (stubs/db/sample.sql), each loaded with its own LoadDataAsync + PresentData and read through the
+' controls it shows.
+Public Class OverviewPanelTests
 
     Private Shared Function Shown(panel As Control, name As String) As Control
         Return panel.Controls.Find(name, True)(0)
@@ -32,7 +33,7 @@ Public Class PanelJobTests
         Return f
     End Function
 
-    ' Job 3: master data.
+    ' Master data.
 
     <Fact>
     Public Sub MGrunddatenSelviVo_ShowsPropertyAndObjects()
@@ -84,7 +85,7 @@ Public Class PanelJobTests
         Assert.Equal({"Amtshaus Hauptgebäude (001)", "1912"}, {lv.Items(0).SubItems(1).Text, lv.Items(0).SubItems(2).Text})
     End Sub
 
-    ' Job 4: areas (net 211 of which 15 air space, gross 310.5, heated 108, cooled 38, without NOF 85.5).
+    ' Areas (net 211 of which 15 air space, gross 310.5, heated 108, cooled 38, without NOF 85.5).
 
     <Fact>
     Public Sub Flaechen_ShowAreasAndConstructionShare()
@@ -98,7 +99,7 @@ Public Class PanelJobTests
                      Texts(g, "tbNetto", "tbNettoflaecheOhneNOF", "tbBrutto", "tbFaktor", "tbBeheizt", "tbGekuehlt"))
     End Sub
 
-    ' Job 5: assignment counts and shares.
+    ' Assignment counts and shares.
 
     <Fact>
     Public Sub MZuweisungen_ShowsCountsAndShares()
@@ -109,7 +110,7 @@ Public Class PanelJobTests
                      Texts(p, "tbRaumBelegtPro", "tbParkplatzBelegtPro", "tbZylinderPro"))
     End Sub
 
-    ' Job 6: plans from the host's tree, the fire-safety plan from the plan folder, fire-safety records.
+    ' Plans from the host's tree, the fire-safety plan from the plan folder, fire-safety records.
 
     <Fact>
     Public Sub MFlaechen2_ShowsPlansFromTreeAndFireSafetyPlanFromFolder()
@@ -130,7 +131,7 @@ Public Class PanelJobTests
         Assert.Equal({"Nein", "Nein", "Nein", "Nein", "Nein", "Nein"}, Texts(p, "tbBestandsplan", "tbSchnitte", "tbAussenanlageplan", "tbAnsichten", "tbBrandschutzplan", "tbBrand"))
     End Sub
 
-    ' Job 7: responsibilities.
+    ' Responsibilities.
 
     <Fact>
     Public Sub ZustaendigkeitenSelviVo_ShowsResponsiblesAdditionalPersonsAndDocuments()
@@ -175,7 +176,7 @@ Public Class PanelJobTests
         End Using
     End Sub
 
-    ' Job 9: rent, contracts, energy.
+    ' Rent, contracts, energy.
 
     <Fact>
     Public Sub MieteVELDATEC_ShowsAreasContractsAndEnergyReferences()
