@@ -128,7 +128,7 @@ Public Class ucLiegUebersicht_SelviVo
         DBLayer.AddDocCat(m_datasource)
     End Sub
 
-    Public Sub LIGMan_OnLoad(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Public Sub ucLiegUebersicht_SelviVo_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
 
     End Sub
